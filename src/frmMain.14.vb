@@ -1,0 +1,91 @@
+Option Strict Off
+Option Explicit On
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "ＤＸＦファイル作成処理"
+
+    Private Sub ＤＸＦJWW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ＤＸＦJWW.Click
+        On Error GoTo ErrorHandler
+        ' Errors from the shared handler end here silently.
+        Call HODXF1_Click(HODXF1, New System.EventArgs())
+ErrorHandler:
+    End Sub
+
+    Private Sub HODXF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HODXF1.Click
+        If Me.ActiveMdiChild Is Nothing Then
+            MessageBox.Show("保存するデータシートは選択されていません", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
+        ' Row 2, columns 15 and 16 (one-based, hence the minus one) get the JW CAD values; they
+        ' are written before the dialog, so they stay set whatever the dialog returns.
+        fＨデータ.LVＨ基本.Items(2 - 1).SubItems(15 - 1).Text = "100"
+        fＨデータ.LVＨ基本.Items(2 - 1).SubItems(16 - 1).Text = "2"
+
+        ' From here an error ends the sub with no save and no message; an error on the lines above
+        ' reaches the caller.
+        On Error GoTo ErrorHandler
+        If Me.ActiveMdiChild.Name = "frmデータシート" Then
+            With SaveFileDialog1
+                .Filter = "面積展開図ファイル (*.DXF)|*.DXF"
+                .RestoreDirectory = True
+                .InitialDirectory = "C:\HS展開データ"
+                Call .ShowDialog()
+            End With
+            ' Strips an upper-case .DXF so it is not doubled: C:\a\b.DXF and C:\a\b both give
+            ' C:\a\b.DXF.
+            If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".DXF" Then
+                ファイル名 = Microsoft.VisualBasic.Left(SaveFileDialog1.FileName, Len(SaveFileDialog1.FileName) - 4)
+            Else
+                ファイル名 = SaveFileDialog1.FileName
+            End If
+            ファイル名 = ファイル名 & ".DXF"
+        End If
+
+        Call ＤＸＦ保存()
+
+        MessageBox.Show("【" & ファイル名 & "】を(JW CAD)ＤＸＦファイル形式で保存しました。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
+ErrorHandler:
+    End Sub
+
+    Private Sub ＤＸＦAuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ＤＸＦAuto.Click
+        On Error GoTo ErrorHandler
+        Call AutoDXF1_Click(AutoDXF1, New System.EventArgs())
+ErrorHandler:
+    End Sub
+
+    Private Sub AutoDXF1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoDXF1.Click
+        If Me.ActiveMdiChild Is Nothing Then
+            MessageBox.Show("保存するデータシートは選択されていません", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
+        ' Same two cells as the JW CAD command, with the AutoCAD values.
+        fＨデータ.LVＨ基本.Items(2 - 1).SubItems(15 - 1).Text = "0.1"
+        fＨデータ.LVＨ基本.Items(2 - 1).SubItems(16 - 1).Text = "3"
+
+        On Error GoTo ErrorHandler
+        If Me.ActiveMdiChild.Name = "frmデータシート" Then
+            With SaveFileDialog1
+                .Filter = "面積展開図ファイル (*.DXF)|*.DXF"
+                .RestoreDirectory = True
+                .InitialDirectory = "C:\HS展開データ"
+                Call .ShowDialog()
+            End With
+            If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".DXF" Then
+                ファイル名 = Microsoft.VisualBasic.Left(SaveFileDialog1.FileName, Len(SaveFileDialog1.FileName) - 4)
+            Else
+                ファイル名 = SaveFileDialog1.FileName
+            End If
+            ファイル名 = ファイル名 & ".DXF"
+        End If
+
+        Call ＤＸＦ保存()
+
+        MessageBox.Show("【" & ファイル名 & "】を(AutoCAD)ＤＸＦファイル形式で保存しました。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
+ErrorHandler:
+    End Sub
+
+#End Region
+End Class

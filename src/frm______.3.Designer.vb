@@ -1,0 +1,4 @@
+Partial Class frm図面詳細設定
+    Inherits System.Windows.Forms.Form
+
+End Class
