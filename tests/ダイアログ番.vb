@@ -1,0 +1,45 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' テスト用: 処理の間に開いたモーダルのダイアログ（MessageBox と ShowDialog のフォーム）を記録して閉じます。
+''' 応答が True を返したダイアログは応答の側で閉じたものとします。
+''' </summary>
+Public Class ダイアログ番
+    Public ReadOnly 記録 As New List(Of String)
+    Public ReadOnly 開いたフォーム As New List(Of Form)
+    Public 応答 As Func(Of Form, Boolean)
+    Public 既定の結果 As DialogResult = DialogResult.Cancel
+
+    Public Shared Function 本文(f As Form) As String
+        Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If fi Is Nothing Then Return f.Text
+        Return f.Text & "|" & CStr(fi.GetValue(f))
+    End Function
+
+    Public Sub 実行(処理 As Action)
+        Dim t As New Timer With {.Interval = 30}
+        AddHandler t.Tick,
+            Sub()
+                Dim fs = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible AndAlso Not 開いたフォーム.Contains(x)).ToList()
+                If fs.Count = 0 Then Exit Sub
+                Dim f = fs.Last()
+                開いたフォーム.Add(f)
+                記録.Add(本文(f))
+                If 応答 IsNot Nothing AndAlso 応答(f) Then Exit Sub
+                f.DialogResult = 既定の結果
+            End Sub
+        t.Start()
+        Try
+            処理()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+    End Sub
+
+    Public Function 含む(語 As String) As Boolean
+        Return 記録.Any(Function(x) x.Contains(語))
+    End Function
+End Class
