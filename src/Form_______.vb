@@ -1,13 +1,12 @@
 Partial Public Class frmデータシート
     Inherits Form
 
-    Private Sub frmデータシート_Load(sender As Object, e As EventArgs)
-        Dim fMain As New frmMain
+    Private Sub frmデータシート_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         fＨデータ = Me
         Me.Text = fＨデータ.Label60.Text
     End Sub
 
-    Private Sub Panel1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Panel1_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel1.MouseDown
         Dim lngWidth As Double, lngHeight As Double
 
         lngWidth = fＨデータ.Width
@@ -41,7 +40,7 @@ Partial Public Class frmデータシート
 
     End Sub
 
-    Private Sub Panel3_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Panel3_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel3.MouseDown
         Dim lngWidth As Double, lngHeight As Double
 
         lngWidth = fＨデータ.Width
@@ -68,7 +67,7 @@ Partial Public Class frmデータシート
 
     End Sub
 
-    Private Sub Cmnuデータ入力_Click(sender As Object, e As EventArgs)
+    Private Sub Cmnuデータ入力_Click(sender As Object, e As EventArgs) Handles Cmnuデータ入力.Click
         Dim fData As New frmデータ入力
         On Error GoTo L0
         ' Text plus 1 is added as numbers, so "3" gives 4. If any step fails, the handler ends
@@ -80,18 +79,19 @@ Partial Public Class frmデータシート
 L0:
     End Sub
 
-    Private Sub Cmnu作図詳細_Click(sender As Object, e As EventArgs)
+    Private Sub Cmnu作図詳細_Click(sender As Object, e As EventArgs) Handles Cmnu作図詳細.Click
         On Error GoTo L0
         fMain.L図面数1.Text = fＨデータ.LVＨ基本.Items(7).SubItems(7).Text + 1
 
 
         Me.Panel1.Visible = True
         Me.Panel3.Visible = False
+        f設定 = New frm図面詳細設定
         f設定.ShowDialog()
 L0:
     End Sub
 
-    Private Sub Cmnu展開図_Click(sender As Object, e As EventArgs)
+    Private Sub Cmnu展開図_Click(sender As Object, e As EventArgs) Handles Cmnu展開図.Click
         On Error GoTo L0
         ' Items(7).SubItems(1) holds the current view name; it is set only at the end, so a run
         ' that fails partway leaves the old name.
@@ -143,7 +143,7 @@ L0:
 L0:
     End Sub
 
-    Private Sub Cmnu数量表_Click(sender As Object, e As EventArgs)
+    Private Sub Cmnu数量表_Click(sender As Object, e As EventArgs) Handles Cmnu数量表.Click
         On Error GoTo L0
         If Me.LVＨ基本.Items(7).SubItems(1).Text = "数量表" Then
             MessageBox.Show("すでに数量表は表示されています", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -209,7 +209,7 @@ L0:
 L0:
     End Sub
 
-    Private Sub Cmnu線反転_Click(sender As Object, e As EventArgs)
+    Private Sub Cmnu線反転_Click(sender As Object, e As EventArgs) Handles Cmnu線反転.Click
         Dim f線反転 As New frm線反転
         On Error GoTo L0
         fMain.L図面数1.Text = fＨデータ.LVＨ基本.Items(7).SubItems(7).Text + 1

@@ -7,7 +7,7 @@ Partial Public Class frmデータシート
     ''' <summary>
     ''' Never sets e.Cancel, so the close always proceeds; fMain must already exist when this runs.
     ''' </summary>
-    Private Sub frmデータシート_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmデータシート_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Clears the check and hides the toolbar together, keeping both in step.
         fMain.ﾂｰﾙﾊﾞｰ図番1.Checked = False
         fMain.ToolBar図番1.Visible = False

@@ -39,7 +39,25 @@ Public Class ダイアログ番
         End Try
     End Sub
 
+    ''' <summary>
+    ''' 開いているフォームをすべて破棄します（Mono では、表示したまま破棄しないフォームのファイナライザーが落ちるため）。
+    ''' </summary>
+    Public Shared Sub 後片付け()
+        For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+            f.Dispose()
+        Next
+    End Sub
+
     Public Function 含む(語 As String) As Boolean
         Return 記録.Any(Function(x) x.Contains(語))
     End Function
+End Class
+
+''' <summary>テストクラスの基底: テストの後に開いているフォームをすべて破棄します。</summary>
+Public MustInherit Class 画面テスト
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ダイアログ番.後片付け()
+    End Sub
 End Class

@@ -1,4 +1,5 @@
 Public Class 起動Tests
+    Inherits 画面テスト
     <Fact>
     Public Sub メイン画面がメニューとツールバー付きで開く()
         Dim 番 As New ダイアログ番
