@@ -40,3 +40,10 @@ Namespace Global.Microsoft.Office.Interop.Excel
         End Sub
     End Class
 End Namespace
+Partial Public Class frmMain
+    ' 仮置き: frmMain.12.vb（HO_CAD）が入るまで frmMain.17.vb の呼び先。
+    Private Sub ＨＯ_ＣＡＤpao作図1_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub ＨＯ_ＣＡＤ作図1_Click(sender As Object, e As EventArgs)
+    End Sub
+End Class
