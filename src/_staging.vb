@@ -6,37 +6,3 @@ Partial Public Class frmデータ入力
     Sub 自動段変用()
     End Sub
 End Class
-Namespace Global.Microsoft.Office.Interop.Excel
-    Public Enum XlBordersIndex
-        xlEdgeLeft = 7
-        xlEdgeTop = 8
-        xlEdgeBottom = 9
-        xlEdgeRight = 10
-    End Enum
-    Public Class Application
-        Public SheetsInNewWorkbook As Object, Workbooks As Object, Visible As Object
-    End Class
-    Public Class Workbook
-        Public Function Worksheets(i As Object) As Object
-            Return Nothing
-        End Function
-    End Class
-    Public Class PageSetup
-        Public BottomMargin, FooterMargin, HeaderMargin, LeftMargin, RightMargin, TopMargin As Object
-    End Class
-    Public Class Worksheet
-        Public Application, Name, PageSetup As Object
-        Public Property Cells(a As Object, b As Object) As Object
-            Get
-                Return Nothing
-            End Get
-            Set(value As Object)
-            End Set
-        End Property
-        Public Function Range(a As Object) As Object
-            Return Nothing
-        End Function
-        Public Sub [Select]()
-        End Sub
-    End Class
-End Namespace
