@@ -48,6 +48,18 @@ Public Class ダイアログ番
         Next
     End Sub
 
+    ''' <summary>
+    ''' Mono のファイルダイアログなら、ファイル名を入れて「Save」/「Open」を押します。
+    ''' </summary>
+    Public Shared Function ファイル名を入れる(d As Form, パス As String) As Boolean
+        Dim 名前欄 = d.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim 決定 = d.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" OrElse b.Text = "Open")
+        If 名前欄 Is Nothing OrElse 決定 Is Nothing Then Return False
+        名前欄.Text = パス
+        決定.PerformClick()
+        Return True
+    End Function
+
     Public Function 含む(語 As String) As Boolean
         Return 記録.Any(Function(x) x.Contains(語))
     End Function
