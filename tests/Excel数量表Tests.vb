@@ -53,15 +53,14 @@ Public Class Excel数量表Tests
     Public Sub Excelが無ければ知らせてブックを作らない()
         Dim 番 As New ダイアログ番
         Dim f As New frmMain
-        Dim k = Registry.CurrentUser.OpenSubKey("Software\OBTARIX Office\tenkaizu2", True)
-        k.SetValue("EXL", "0")
+        Registry.CurrentUser.OpenSubKey("Software\OBTARIX Office\tenkaizu2", True).SetValue("EXL", "0")
         Try
             番.実行(Sub()
                        新規シートを開く(f)
                        f.Excel数量表1.PerformClick()
                    End Sub)
         Finally
-            k.SetValue("EXL", "1")
+            Registry.CurrentUser.OpenSubKey("Software\OBTARIX Office\tenkaizu2", True).SetValue("EXL", "1")
         End Try
         Assert.True(番.含む("ＨＳ面積・展開図２|MicrosoftＥｘｃｅｌがインストールされていません"))
         Assert.Empty(ブック())
