@@ -37,7 +37,9 @@ Skip:
             ' Only the exact string "1" counts as installed. Any other value, including no value,
             ' leads to the install prompt.
             If stringHOC = "1" Then
-                ＨＯ作図()
+                ' HO_CAD.HocApp names HO_CAD's COM class 531E4DC4-AA0D-11D6-9264-0050BF09808A. If
+                ' nothing is registered under it, the New throws and nothing is drawn.
+                ＨＯ作図(New HO_CAD.HocApp)
             Else
                 Select Case MessageBox.Show("ＨＯ_ＣＡＤがインストールされていません" & vbCr & vbCr & vbCr & _
                                              "ＨＯ_ＣＡＤ Ver.2.70をインストールしますか？  " & vbCr, _
@@ -154,6 +156,12 @@ ErrorHandler:
         MessageBox.Show("ＨＯ_ＣＡＤｐａｏ（正規版）がインストールされていません", "HS切削＆オーバーレイ", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Exit Sub
 
+    End Sub
+
+    'ＨＯ_ＣＡＤpao作図-----------------------------------------------------------------------------------
+    ' The same drawing as ＨＯ作図, through the same COM class, into the running pao and its sheet "無題０".
+    Private Sub ＨＯpao作図()
+        ＨＯ作図(New HO_CAD.HocApp)
     End Sub
 
 

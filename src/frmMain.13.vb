@@ -10,12 +10,9 @@ Partial Public Class frmMain
     ''' so moving a column in that list changes what is drawn here. Any text passed to CInt,
     ''' CSng, CShort or CDbl must be numeric. Otherwise an InvalidCastException stops the
     ''' drawing part way, and whatever was already sent stays in the CAD program.
+    ''' hoc is the target: HO_CAD V2.70 or pao, or the ＤＸＦ図 of ＤＸＦ保存.
     ''' </summary>
-    Private Sub ＨＯ作図()
-        ' The CAD program is reached through COM under this class ID. If nothing is registered
-        ' under it, Activator.CreateInstance throws and nothing is drawn.
-        Dim HOCAD As System.Guid = New System.Guid("531E4DC4-AA0D-11D6-9264-0050BF09808A")
-        Dim hoc As HO_CAD.HocApp = CType(Activator.CreateInstance(System.Type.GetTypeFromCLSID(HOCAD)), HO_CAD.HocApp)
+    Private Sub ＨＯ作図(ByVal hoc As HO_CAD.HocApp)
 
         Dim 開始行, Mj, 行数, m As Integer
         Dim グループ, 属性, 色, 線種, 配置 As Short

@@ -87,5 +87,22 @@ ErrorHandler:
 ErrorHandler:
     End Sub
 
+    ''' <summary>
+    ''' Saves the sheet's drawing to ファイル名 as an ASCII DXF file: ＨＯ作図 draws into a ＤＸＦ図, whose
+    ''' lines are then written out. Row 2 columns 15 and 16 of LVＨ基本, set by the DXF command, are
+    ''' the unit factor for every coordinate and size and the number of decimals (JW_CAD/HO_CAD type
+    ''' 100 and 2, AutoCAD type 0.1 and 3).
+    ''' </summary>
+    Private Sub ＤＸＦ保存()
+        Dim dxf As New ＤＸＦ図(CDbl(fＨデータ.LVＨ基本.Items(2 - 1).SubItems(15 - 1).Text), CInt(fＨデータ.LVＨ基本.Items(2 - 1).SubItems(16 - 1).Text))
+        Dim 行 As String
+        ＨＯ作図(dxf)
+        FileOpen(1, ファイル名, OpenMode.Output)
+        For Each 行 In dxf.行()
+            PrintLine(1, 行)
+        Next
+        FileClose(1)
+    End Sub
+
 #End Region
 End Class
