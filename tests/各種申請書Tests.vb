@@ -3,6 +3,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 
 Public Class 各種申請書Tests
+    Inherits 画面テスト
     ' frm認証 のボタンと同じ開き方: fMain.TSL申請書 を "0" にして New と Show。
     Private Shared Function 開く() As frm各種申請書
         fMain = New frmMain
@@ -28,49 +29,37 @@ Public Class 各種申請書Tests
     Public Sub 新規の送信で件名と入力がメールで届く()
         Dim 受信 = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "smtp-standin", "mail")
         Dim f = 開く()
-        Try
-            Dim 欄 = 新規欄(f)
-            For i = 0 To 欄.Length - 1
-                欄(i).Text = "入力" & ChrW(&H3041 + i) & "。"
-            Next
-            Dim 前 = Directory.GetFiles(受信)
-            Dim 番 As New ダイアログ番
-            番.実行(Sub() f.Btn新規送信.PerformClick())
-            Assert.Equal({"|送信しました"}, 番.記録)
-            Dim メール = 読む(Directory.GetFiles(受信).Except(前).Single())
-            Assert.Contains("Subject: " & f.Label新規件名.Text & vbCrLf, メール)
-            For Each tb In 欄
-                Assert.Contains(tb.Text, メール)
-            Next
-        Finally
-            f.Dispose()
-        End Try
+        Dim 欄 = 新規欄(f)
+        For i = 0 To 欄.Length - 1
+            欄(i).Text = "入力" & ChrW(&H3041 + i) & "。"
+        Next
+        Dim 前 = Directory.GetFiles(受信)
+        Dim 番 As New ダイアログ番
+        番.実行(Sub() f.Btn新規送信.PerformClick())
+        Assert.Equal({"|送信しました"}, 番.記録)
+        Dim メール = 読む(Directory.GetFiles(受信).Except(前).Single())
+        Assert.Contains("Subject: " & f.Label新規件名.Text & vbCrLf, メール)
+        For Each tb In 欄
+            Assert.Contains(tb.Text, メール)
+        Next
     End Sub
 
     <Fact>
     Public Sub 新規のリセットではいを選ぶと入力が消える()
         Dim f = 開く()
-        Try
-            For Each tb In 新規欄(f)
-                tb.Text = "入力"
-            Next
-            Dim 番 As New ダイアログ番 With {.既定の結果 = DialogResult.Yes}
-            番.実行(Sub() f.Btn新規リセット.PerformClick())
-            Assert.True(番.含む("入力データをリセットしますか？"))
-            Assert.All(新規欄(f), Sub(tb) Assert.Equal("", tb.Text))
-        Finally
-            f.Dispose()
-        End Try
+        For Each tb In 新規欄(f)
+            tb.Text = "入力"
+        Next
+        Dim 番 As New ダイアログ番 With {.既定の結果 = DialogResult.Yes}
+        番.実行(Sub() f.Btn新規リセット.PerformClick())
+        Assert.True(番.含む("入力データをリセットしますか？"))
+        Assert.All(新規欄(f), Sub(tb) Assert.Equal("", tb.Text))
     End Sub
 
     <Fact>
     Public Sub 認証画面からの開き方で新規のタブが出る()
         Dim f = 開く()
-        Try
-            Assert.Equal("新規", f.TabControl1.SelectedTab.Text)
-            Assert.Same(f.TabControl1.SelectedTab, f.TB新規名前.Parent)
-        Finally
-            f.Dispose()
-        End Try
+        Assert.Equal("新規", f.TabControl1.SelectedTab.Text)
+        Assert.Same(f.TabControl1.SelectedTab, f.TB新規名前.Parent)
     End Sub
 End Class
