@@ -8,10 +8,7 @@ Public Class Excel数量表Tests
         Return IO.Directory.GetFiles(IO.Path.GetTempPath(), "Excel-" & Process.GetCurrentProcess().Id & "-Book*.txt")
     End Function
 
-    Private Shared Sub 新規シートを開く(f As frmMain)
-        fMain = f
-        f.Show()
-        f.新規1.PerformClick()
+    Private Shared Sub ブックを消す()
         For Each p In ブック()
             IO.File.Delete(p)
         Next
@@ -20,9 +17,9 @@ Public Class Excel数量表Tests
     <Fact>
     Public Sub 面積計算書が新しいブックの1枚目に入る()
         Dim 番 As New ダイアログ番
-        Dim f As New frmMain
+        Dim f = 番.新規シート()
+        ブックを消す()
         番.実行(Sub()
-                   新規シートを開く(f)
                    ' 新規の 2 測点に No.2〜No.5 を足して 6 測点にする（左幅員 7.500〜8.250）
                    For n = 2 To 5
                        Dim r = CType(fＨデータ.ListView3.Items(1).Clone(), ListViewItem)
@@ -52,13 +49,11 @@ Public Class Excel数量表Tests
     <Fact>
     Public Sub Excelが無ければ知らせてブックを作らない()
         Dim 番 As New ダイアログ番
-        Dim f As New frmMain
+        Dim f = 番.新規シート()
+        ブックを消す()
         Registry.CurrentUser.OpenSubKey("Software\OBTARIX Office\tenkaizu2", True).SetValue("EXL", "0")
         Try
-            番.実行(Sub()
-                       新規シートを開く(f)
-                       f.Excel数量表1.PerformClick()
-                   End Sub)
+            番.実行(Sub() f.Excel数量表1.PerformClick())
         Finally
             Registry.CurrentUser.OpenSubKey("Software\OBTARIX Office\tenkaizu2", True).SetValue("EXL", "1")
         End Try

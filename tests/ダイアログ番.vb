@@ -60,6 +60,23 @@ Public Class ダイアログ番
         Return True
     End Function
 
+    ''' <summary>
+    ''' プログラムの起動（New frmMain と Show）から、新規作成 → 図面サイズの決定までを行い、2 測点の新しいシートを開きます。
+    ''' 決定のあとに開いたままのデータ入力画面は閉じます。
+    ''' </summary>
+    Public Function 新規シート() As frmMain
+        Dim f As New frmMain
+        実行(Sub() f.Show())
+        実行(Sub()
+               f.新規1.PerformClick()
+               Application.OpenForms.OfType(Of frm図面サイズ)().First().Btn決定.PerformClick()
+           End Sub)
+        For Each d In Application.OpenForms.OfType(Of frmデータ入力)().ToList()
+            d.Close()
+        Next
+        Return f
+    End Function
+
     Public Function 含む(語 As String) As Boolean
         Return 記録.Any(Function(x) x.Contains(語))
     End Function

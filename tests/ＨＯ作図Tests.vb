@@ -3,16 +3,11 @@ Public Class ＨＯ作図Tests
 
     Private ReadOnly 記録ファイル As String = IO.Path.Combine(IO.Path.GetTempPath(), "HO_CAD.txt")
     Private ReadOnly 番 As New ダイアログ番
-    Private ReadOnly f As New frmMain
+    Private f As frmMain
 
     ' 新規で 2 測点のシートを開く（図面サイズは既定の A1 のまま決定）。
     Private Sub シートを開く()
-        番.実行(Sub() f.Show())
-        fMain = f ' frmMain_Load（frmMain.4.vb）がまだビルドに入っていないため
-        番.実行(Sub()
-                   f.新規1.PerformClick()
-                   Application.OpenForms.OfType(Of frm図面サイズ)().First().Btn決定.PerformClick()
-               End Sub)
+        f = 番.新規シート()
         IO.File.Delete(記録ファイル)
     End Sub
 
@@ -86,6 +81,7 @@ Public Class ＨＯ作図Tests
 
     <Fact>
     Public Sub シートがなければ各コマンドが自分のメッセージを出す()
+        f = New frmMain
         番.実行(Sub() f.Show())
         番.記録.Clear()
         番.実行(Sub()
