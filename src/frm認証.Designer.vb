@@ -25,6 +25,7 @@ Partial Class frm認証
     Friend WithEvents 本パスワード As System.Windows.Forms.TextBox
     Friend WithEvents 認証 As System.Windows.Forms.Button
     Friend WithEvents 閉じる As System.Windows.Forms.Button
+    Friend WithEvents 申込書 As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -40,6 +41,7 @@ Partial Class frm認証
         Me.本パスワード = New System.Windows.Forms.TextBox()
         Me.認証 = New System.Windows.Forms.Button()
         Me.閉じる = New System.Windows.Forms.Button()
+        Me.申込書 = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.SuspendLayout()
         '
@@ -151,10 +153,21 @@ Partial Class frm認証
         Me.閉じる.Text = "閉じる"
         Me.ToolTip1.SetToolTip(Me.閉じる, "画面を閉じます")
         '
+        '申込書
+        '
+        Me.申込書.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.申込書.Location = New System.Drawing.Point(392, 204)
+        Me.申込書.Name = "申込書"
+        Me.申込書.Size = New System.Drawing.Size(112, 24)
+        Me.申込書.TabIndex = 3
+        Me.申込書.Text = "購入申込書"
+        Me.ToolTip1.SetToolTip(Me.申込書, "この仮パスワードでソフト購入申込書（メール）を作成します")
+        '
         'frm認証
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.ClientSize = New System.Drawing.Size(520, 244)
+        Me.Controls.Add(Me.申込書)
         Me.Controls.Add(Me.閉じる)
         Me.Controls.Add(Me.認証)
         Me.Controls.Add(Me.Label16)

@@ -56,6 +56,21 @@ Public Class frm認証
         閉じる.BackColor = Color.FromArgb(&HF0, &HF0, &HF0)
     End Sub
 
+    Private Sub 申込書_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles 申込書.MouseEnter
+        申込書.BackColor = Color.FromArgb(&HB5, &HDA, &HFF)
+    End Sub
+
+    Private Sub 申込書_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles 申込書.MouseLeave
+        申込書.BackColor = Color.FromArgb(&HF0, &HF0, &HF0)
+    End Sub
+
+    ' Opens the application mails on the 新規 tab ("0"), which carries this PC's 仮パスワード.
+    Private Sub 申込書_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 申込書.Click
+        Dim 申請書 As New frm各種申請書
+        fMain.TSL申請書.Text = "0"
+        申請書.ShowDialog()
+    End Sub
+
     Private Sub 閉じる_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 閉じる.Click
         Me.Close()
     End Sub

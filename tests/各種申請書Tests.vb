@@ -57,9 +57,20 @@ Public Class 各種申請書Tests
     End Sub
 
     <Fact>
-    Public Sub 認証画面からの開き方で新規のタブが出る()
-        Dim f = 開く()
-        Assert.Equal("新規", f.TabControl1.SelectedTab.Text)
-        Assert.Same(f.TabControl1.SelectedTab, f.TB新規名前.Parent)
+    Public Sub 認証画面の購入申込書ボタンで新規のタブが出る()
+        Dim 番 As New ダイアログ番
+        Dim f As New frmMain
+        番.実行(Sub() f.Show())
+        番.実行(Sub() f.ライセンス認証Menu.PerformClick())
+        Dim 認証 = Application.OpenForms.OfType(Of frm認証)().Single()
+        Dim 開いた As frm各種申請書 = Nothing
+        Dim 番2 As New ダイアログ番 With {.応答 = Function(d)
+                                                    開いた = TryCast(d, frm各種申請書)
+                                                    Return False
+                                                End Function}
+        f.TSL申請書.Text = "3"
+        番2.実行(Sub() 認証.申込書.PerformClick())
+        Assert.Equal("新規", 開いた.TabControl1.SelectedTab.Text)
+        Assert.Same(開いた.TabControl1.SelectedTab, 開いた.TB新規名前.Parent)
     End Sub
 End Class
