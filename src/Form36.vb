@@ -1,7 +1,7 @@
 Partial Public Class frmデータシート
     Inherits Form
 
-    Private Sub Panel3_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel3.Paint
+    Friend Sub Panel3_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel3.Paint
         fMain.StatusLabel1.Text = "操作ヒント"
         fMain.StatusLabel2.Text = "F1 キーでヘルプ表示"
         fMain.StatusLabel3.Text = "マウスの右クリックでメニュー画面が表示されます"

@@ -47,10 +47,9 @@ L0:
 L0:
     End Sub
     Private Sub プレビュー1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles プレビュー1.Click
-        Dim FRM1 As New frmMain
         Dim frm印刷倍率 As New frm印刷倍率
         On Error GoTo L0
-        FRM1.StatusLabel3.Text = "縦・横表示はページ設定で"
+        Me.StatusLabel3.Text = "縦・横表示はページ設定で"
         With Me
             If ActiveMdiChild Is Nothing Then
                 MessageBox.Show("印刷ﾌﾟﾚﾋﾞｭｰするデータシートは選択されていません", _
@@ -112,7 +111,11 @@ L0:
                 ' zoom.
                 .PrintPreviewControl.AutoZoom = False
                 .PrintPreviewControl.Zoom = 0.5
+                ' Mono's preview leaves its own controller on the document, so 印刷 would print
+                ' into it: the document's controller is put back after the preview.
+                Dim 印刷制御 As PrintController = PrintDocument1.PrintController
                 .ShowDialog()
+                PrintDocument1.PrintController = 印刷制御
             End With
         End With
 L0:
@@ -150,6 +153,51 @@ L0:
         End If
         frm印刷倍率.ShowDialog()
 L0:
+    End Sub
+    '****************
+    '*****印刷倍率****
+    '****************
+    Private Sub 印刷倍率_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 印刷倍率.Click
+        Dim frm印刷倍率 As New frm印刷倍率
+        On Error GoTo L0
+        If ActiveMdiChild Is Nothing Then
+            MessageBox.Show("印刷倍率を設定するデータシートは選択されていません", _
+                            "ＨＳ面積・展開図２", MessageBoxButtons.OK, _
+                             MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        frm印刷倍率.ShowDialog()
+L0:
+    End Sub
+    '****************
+    '*****印刷描画****
+    '****************
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' The sheet's paint routines draw its current page in units of 1/100 inch, scaled by the
+        ' screen zoom of LVＨ基本 row 4 (ScaleTransform, reset and set again inside). The zoom is
+        ' set to 1 while they draw on the page, and the drawing's print scale (row 6 column 6) is
+        ' set outside a graphics container, where their ResetTransform does not reach: A3 at 70
+        ' fills A4. The table is an A4 page at 100 percent, as the preview says. The zoom and the
+        ' status text the paint routines write are put back afterwards.
+        Dim 倍率X, 倍率Y, 状態 As String
+        倍率X = fＨデータ.LVＨ基本.Items(4).SubItems(1).Text
+        倍率Y = fＨデータ.LVＨ基本.Items(4).SubItems(2).Text
+        状態 = Me.StatusLabel3.Text
+        Try
+            fＨデータ.LVＨ基本.Items(4).SubItems(1).Text = "1"
+            fＨデータ.LVＨ基本.Items(4).SubItems(2).Text = "1"
+            If fＨデータ.LVＨ基本.Items(7).SubItems(1).Text = "展開図" Then
+                e.Graphics.ScaleTransform(CSng(fＨデータ.LVＨ基本.Items(6).SubItems(6).Text) / 100, CSng(fＨデータ.LVＨ基本.Items(6).SubItems(6).Text) / 100)
+                e.Graphics.BeginContainer()
+                fＨデータ.Panel1_Paint(fＨデータ.Panel1, New PaintEventArgs(e.Graphics, e.PageBounds))
+            Else
+                fＨデータ.Panel3_Paint(fＨデータ.Panel3, New PaintEventArgs(e.Graphics, e.PageBounds))
+            End If
+        Finally
+            fＨデータ.LVＨ基本.Items(4).SubItems(1).Text = 倍率X
+            fＨデータ.LVＨ基本.Items(4).SubItems(2).Text = 倍率Y
+            Me.StatusLabel3.Text = 状態
+        End Try
     End Sub
     '***********
     '*****重ね****

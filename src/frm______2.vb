@@ -12,7 +12,7 @@ Partial Public Class frmデータシート
     ''' numeric throws InvalidCastException wherever it is assigned to a numeric variable or
     ''' compared with a number.
     ''' </summary>
-    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Friend Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         Dim Hensenkankaku As Integer
         Dim 表題X, 表題Y As Integer
         Dim 倍率, X0, X1, X2, Y0, Y1, Y2 As Single
