@@ -482,7 +482,7 @@ label1:
                 ListView3.SelectedItems(0).SubItems(30).Text = TB実全幅員.Text
 
                 ' 差全幅員の表示
-                Lbl差全幅員.Text = Math.Round((CType(TB実全幅員.Text, Double) - CType(Lbl全幅員.Text, Double)) * (1000), 3)
+                Lbl差全幅員.Text = Math.Round((CType(TB実全幅員.Text, Double) - CType(Lbl設全幅員.Text, Double)) * (1000), 3)
 
                 ListView2.SelectedItems(0).SubItems(13).Text = Lbl差全幅員.Text
                 ListView3.SelectedItems(0).SubItems(29).Text = Lbl差全幅員.Text
@@ -539,6 +539,7 @@ label1:
                 If n = 1 Then
                     MessageBox.Show("起点座標を１００に仮定します", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     TB座標X.Text = "100"
+                    ListView3.SelectedItems(0).SubItems(2).Text = TB座標X.Text
                 Else
                     ' On later stations a non-numeric X is stored as empty text, not as zero.
                     TB座標X.Text = ""

@@ -135,8 +135,12 @@ Partial Public Class frmデータ入力
 
     ''' <summary>
     ''' Copies the selected row into the edit fields, using the 32-column layout built on load.
+    ''' The station counts beside both page boxes follow the list, which append, insert and delete
+    ''' change before they call this.
     ''' </summary>
     Private Sub ListView3_Click(sender As Object, e As EventArgs) Handles ListView3.Click
+        Me.L図面数D1.Text = Me.ListView3.Items.Count
+        Me.L図面数D2.Text = Me.ListView3.Items.Count
         If Me.ListView3.SelectedItems.Count > 0 Then
             Me.Label1M.Text = Me.ListView3.SelectedItems.Item(0).Text        '_SelectedItems後ろに、0、をつけ忘れないこと
             Me.TB番号D1.Text = Me.ListView3.SelectedItems.Item(0).Text

@@ -14,6 +14,7 @@ Partial Public Class frmデータ入力
                 If n = 1 Then
                     MessageBox.Show("起点座標を１００に仮定します", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     TB座標Y.Text = "100"
+                    ListView3.SelectedItems(0).SubItems(3).Text = TB座標Y.Text
                 Else
                     TB座標Y.Text = ""
                     ListView3.SelectedItems(0).SubItems(3).Text = TB座標Y.Text
