@@ -382,4 +382,89 @@ Partial Public Class frmデータ入力
         ' 4.
         fMain.L図面数1.Text = fＨデータ.LVＨ基本.Items(7).SubItems(7).Text + 1
     End Sub
+
+    Private Sub Btn決定WL_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn決定WL.MouseEnter
+        Btn決定WL.BackColor = Color.FromArgb(181, 218, 255)
+    End Sub
+
+    Private Sub Btn決定WL_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn決定WL.MouseLeave
+        Btn決定WL.BackColor = Color.FromArgb(240, 240, 240)
+    End Sub
+
+    Private Sub Btn自動段替_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn自動段替.MouseEnter
+        Btn自動段替.BackColor = Color.FromArgb(181, 218, 255)
+    End Sub
+
+    Private Sub Btn自動段替_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn自動段替.MouseLeave
+        Btn自動段替.BackColor = Color.FromArgb(240, 240, 240)
+    End Sub
+
+    Private Sub Btn図番解除_Click(sender As System.Object, e As System.EventArgs) Handles Btn図番解除.Click
+        n = ListView3.Items.Count
+        ' Every station goes back to drawing 1. Break coordinates stay, so the later rows remain
+        ' as row breaks on that one drawing.
+        For i = 0 To n - 1
+            ListView3.Items(i).SubItems(1).Text = "1"
+        Next
+        面積再計算()
+        図番のカウント()
+        fＨデータ.Panel1.Visible = False
+        fＨデータ.Panel3.Visible = False
+        fＨデータ.Panel1.Visible = True
+        fMain.L図面数1.Text = fＨデータ.LVＨ基本.Items(7).SubItems(7).Text + 1
+    End Sub
+
+    ''' <summary>
+    ''' Numbers the drawings (column 1) and sets the row-break coordinates (columns 2 and 3) so the
+    ''' stations fit the drawing frame of the paper. Every row starts at station 1's X, and rows go
+    ''' down from station 1's Y, one row pitch apart. A station starts a new row when the station
+    ''' after it would pass the frame's right edge less its left margin (A1 3200 - 50), because the
+    ''' segment to a break station is still drawn at the end of the old row. A row whose lower part
+    ''' (right side, station markers and names) would pass the top of the quantity table
+    ''' (TB数量表Ｙ) starts a new drawing at station 1's X and Y, up to drawing 9. Lengths are in sheet units as 面積再計算 makes them: one metre is 7.875 ×
+    ''' 500 / scale. The row pitch is the widest left side (width plus median) plus the widest
+    ''' right side plus 120 × 300 / horizontal scale for the station markers and names below it.
+    ''' </summary>
+    Sub 自動段変用()
+        Dim 枠左, 枠右, 始X, 始Y, 行Y, 上幅, 下幅 As Single
+        Dim 横, 行始距離, 次距離 As Double
+        Dim 図番 As Integer = 1
+        If fＨデータ.LVＨ基本.Items(1).SubItems(11).Text = "A1" Then
+            枠左 = 50 : 枠右 = 3200
+        ElseIf fＨデータ.LVＨ基本.Items(1).SubItems(11).Text = "A2" Then
+            枠左 = 40 : 枠右 = 2220
+        ElseIf fＨデータ.LVＨ基本.Items(1).SubItems(11).Text = "A3" Then
+            枠左 = 30 : 枠右 = 1610
+        End If
+        n = ListView3.Items.Count
+        横 = Math.Round(500 / TB縮尺横.Text, 3) * 7.875
+        For i = 0 To n - 1
+            上幅 = Math.Max(上幅, (CDbl(ListView3.Items(i).SubItems(10).Text) + CDbl(ListView3.Items(i).SubItems(17).Text)) * Math.Round(500 / TB縮尺縦.Text, 3) * 7.875)
+            下幅 = Math.Max(下幅, (CDbl(ListView3.Items(i).SubItems(11).Text) + CDbl(ListView3.Items(i).SubItems(18).Text)) * Math.Round(500 / TB縮尺縦.Text, 3) * 7.875)
+        Next
+        下幅 = 下幅 + 120 * 300 / TB縮尺横.Text
+        始X = ListView3.Items(0).SubItems(2).Text
+        始Y = ListView3.Items(0).SubItems(3).Text
+        行Y = 始Y
+        行始距離 = ListView3.Items(0).SubItems(6).Text * TB測点間距離.Text + ListView3.Items(0).SubItems(8).Text
+        ListView3.Items(0).SubItems(1).Text = "1"
+        For i = 1 To n - 1
+            ListView3.Items(i).SubItems(2).Text = ""
+            ListView3.Items(i).SubItems(3).Text = ""
+            If i < n - 1 Then
+                次距離 = ListView3.Items(i + 1).SubItems(6).Text * TB測点間距離.Text + ListView3.Items(i + 1).SubItems(8).Text
+                If 始X + (次距離 - 行始距離) * 横 > 枠右 - 枠左 Then
+                    行Y = 行Y + 下幅 + 上幅
+                    If 行Y + 下幅 > CSng(TB数量表Ｙ.Text) And 図番 < 9 Then
+                        図番 = 図番 + 1
+                        行Y = 始Y
+                    End If
+                    ListView3.Items(i).SubItems(2).Text = 始X
+                    ListView3.Items(i).SubItems(3).Text = 行Y
+                    行始距離 = ListView3.Items(i).SubItems(6).Text * TB測点間距離.Text + ListView3.Items(i).SubItems(8).Text
+                End If
+            End If
+            ListView3.Items(i).SubItems(1).Text = 図番
+        Next
+    End Sub
 End Class

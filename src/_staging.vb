@@ -2,7 +2,3 @@
 Public Class frm線反転
     Inherits Form
 End Class
-Partial Public Class frmデータ入力
-    Sub 自動段変用()
-    End Sub
-End Class

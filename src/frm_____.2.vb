@@ -452,7 +452,7 @@ Err_内容に数字以外:
         End If
     End Sub
 
-    Private Sub TB中分L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TB中分L_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB中分L.KeyPress
         Dim str1 As String
         Dim dec1 As Single
 
@@ -498,6 +498,42 @@ Err_内容に数字以外:
             MessageBox.Show("入力にミス（数字以外）があります", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
             TB中分L.Focus()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The median choice is kept in row 6, column 7 of LVＨ基本: "0" means no median, as the Load
+    ''' reads it. The median boxes take input only while a median is chosen.
+    ''' </summary>
+    Private Sub RB中分有り_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB中分有り.CheckedChanged
+        If Me.RB中分有り.Checked = True Then
+            fＨデータ.LVＨ基本.Items(6).SubItems(7).Text = "1"
+            Me.TB中分L.Enabled = True
+            Me.TB中分R.Enabled = True
+        End If
+    End Sub
+
+    Private Sub RB中分無し_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB中分無し.CheckedChanged
+        If Me.RB中分無し.Checked = True Then
+            fＨデータ.LVＨ基本.Items(6).SubItems(7).Text = "0"
+            Me.TB中分L.Enabled = False
+            Me.TB中分R.Enabled = False
+        End If
+    End Sub
+
+    Private Sub RB中分有り_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB中分有り.MouseEnter
+        RB中分有り.BackColor = Color.FromArgb(181, 218, 255)
+    End Sub
+
+    Private Sub RB中分有り_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB中分有り.MouseLeave
+        RB中分有り.BackColor = Color.FromArgb(240, 240, 240)
+    End Sub
+
+    Private Sub RB中分無し_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB中分無し.MouseEnter
+        RB中分無し.BackColor = Color.FromArgb(181, 218, 255)
+    End Sub
+
+    Private Sub RB中分無し_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB中分無し.MouseLeave
+        RB中分無し.BackColor = Color.FromArgb(240, 240, 240)
     End Sub
 
 End Class

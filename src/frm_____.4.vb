@@ -212,7 +212,7 @@ L0:
 L0:
     End Sub '777
 
-    Private Sub TB閉じるD1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB閉じるD1.Click    '778
+    Private Sub TB閉じるD1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB閉じるD1.Click, Btn閉じる.Click    '778
         ' The form closes only on Yes. No leaves the form open and unchanged.
         Select Case MessageBox.Show("入力データを確定してありますね？", "HS切削＆オーバーレイ",
                                         MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -222,6 +222,35 @@ L0:
                 Exit Sub
         End Select
     End Sub '778
+
+    '〈次へ進む〉
+    ''' <summary>
+    ''' One-point advice: Lblカウント 0 is the topic list in GroupBox1, and step n (1 to 6) shows in
+    ''' PBoxH1 the picture of topic n, kept in PBoxH(n + 1).
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Lblカウント.Text = "6" Then
+            MessageBox.Show("ワンポイントアドバイスは終わりました。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            Exit Sub
+        End If
+        Lblカウント.Text = CInt(Lblカウント.Text) + 1
+        PBoxH1.Image = Choose(CInt(Lblカウント.Text), PBoxH2.Image, PBoxH3.Image, PBoxH4.Image, PBoxH5.Image, PBoxH6.Image, PBoxH7.Image)
+        GroupBox1.Visible = False
+    End Sub
+
+    '〈前に戻る〉
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Lblカウント.Text = "0" Then
+            MessageBox.Show("これより前はありません。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Question)
+            Exit Sub
+        End If
+        Lblカウント.Text = CInt(Lblカウント.Text) - 1
+        If Lblカウント.Text = "0" Then
+            GroupBox1.Visible = True
+        Else
+            PBoxH1.Image = Choose(CInt(Lblカウント.Text), PBoxH2.Image, PBoxH3.Image, PBoxH4.Image, PBoxH5.Image, PBoxH6.Image, PBoxH7.Image)
+        End If
+    End Sub
 
     Private Sub TB最前へD2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB最前へD2.Click    '766
         On Error GoTo L0
