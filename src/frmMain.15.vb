@@ -120,7 +120,7 @@ L0:
     '****************
     '*****ページ設定****
     '****************
-    Private Sub TSBﾍﾟｰｼﾞ設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSBﾍﾟｰｼﾞ設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBﾍﾟｰｼﾞ設定.Click
         'フォーム設定
         On Error GoTo L0
         Call ﾍﾟｰｼﾞ設定1_Click(ﾍﾟｰｼﾞ設定1, New System.EventArgs())

@@ -172,7 +172,7 @@ Err_Renamed:
     ''' Each fixed level writes the same value to both zoom cells and checks only its own menu
     ''' entry.
     ''' </summary>
-    Private Sub CM200A_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CM200A_Click(sender As System.Object, e As System.EventArgs) Handles CM200A.Click
 
         On Error GoTo Err_Renamed
 
@@ -199,7 +199,7 @@ Err_Renamed:
 
     End Sub
 
-    Private Sub CM150A_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CM150A_Click(sender As System.Object, e As System.EventArgs) Handles CM150A.Click
 
         On Error GoTo Err_Renamed
 
@@ -225,7 +225,7 @@ Err_Renamed:
 Err_Renamed:
     End Sub
 
-    Private Sub CM100A_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CM100A_Click(sender As System.Object, e As System.EventArgs) Handles CM100A.Click
 
         On Error GoTo Err_Renamed
 
@@ -251,7 +251,7 @@ Err_Renamed:
 Err_Renamed:
     End Sub
 
-    Private Sub CM75A_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CM75A_Click(sender As System.Object, e As System.EventArgs) Handles CM75A.Click
 
         On Error GoTo Err_Renamed
 
@@ -277,7 +277,7 @@ Err_Renamed:
 Err_Renamed:
     End Sub
 
-    Private Sub CM50A_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CM50A_Click(sender As System.Object, e As System.EventArgs) Handles CM50A.Click
 
         On Error GoTo Err_Renamed
 
@@ -303,7 +303,7 @@ Err_Renamed:
 Err_Renamed:
     End Sub
 
-    Private Sub CM25A_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CM25A_Click(sender As System.Object, e As System.EventArgs) Handles CM25A.Click
 
         On Error GoTo Err_Renamed
 
@@ -332,7 +332,7 @@ Err_Renamed:
 
 
     '展開図
-    Private Sub TSB文字サイズ_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TSB文字サイズ_TextChanged(sender As System.Object, e As System.EventArgs) Handles TSB文字サイズ.TextChanged
 
         ' Nothing is written until an MDI child is open. These size handlers redraw only the
         ' drawing panel, whichever view is shown.
@@ -347,7 +347,7 @@ Err_Renamed:
     End Sub
 
     '展開図
-    Private Sub TSB数量表サイズ_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TSB数量表サイズ_TextChanged(sender As System.Object, e As System.EventArgs) Handles TSB数量表サイズ.TextChanged
 
         If (Me.ActiveMdiChild Is Nothing) Then Exit Sub
 
@@ -361,7 +361,7 @@ Err_Renamed:
     End Sub
 
     '表題サイズ
-    Private Sub TSB表題サイズ_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TSB表題サイズ_TextChanged(sender As System.Object, e As System.EventArgs) Handles TSB表題サイズ.TextChanged
 
         If (Me.ActiveMdiChild Is Nothing) Then Exit Sub
 
@@ -375,7 +375,7 @@ Err_Renamed:
     End Sub
 
     '展開図と数量表
-    Private Sub TSB展開図と数量表_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB展開図と数量表_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB展開図と数量表.Click
 
         ' Layout codes in Items(5).SubItems(10) are 1 for drawing and table, 2 for drawing only
         ' and 3 for table only. The size boxes that the chosen layout does not use are disabled.
@@ -407,7 +407,7 @@ Err_Renamed:
 
     End Sub
 
-    Private Sub TSB展開図のみ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB展開図のみ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB展開図のみ.Click
 
         TSB展開図と数量表.Checked = False
         TSB展開図のみ.Checked = True
@@ -434,7 +434,7 @@ Err_Renamed:
 
     End Sub
 
-    Private Sub TSB数量表のみ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB数量表のみ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB数量表のみ.Click
 
         TSB展開図と数量表.Checked = False
         TSB展開図のみ.Checked = False
@@ -464,7 +464,7 @@ Err_Renamed:
     ''' <summary>
     ''' The deduction-table entry is offered only in table view.
     ''' </summary>
-    Private Sub TSB左右全_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB左右全_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB左右全.Click
 
         If fＨデータ.LVＨ基本.Items(7).SubItems(1).Text = "展開図" Then
             TSB控除数量表.Visible = False
@@ -476,7 +476,7 @@ Err_Renamed:
 
 
     'こちらは横幅員ありメニュー
-    Private Sub TSB左右幅表示_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB左右幅表示_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB左右幅表示.Click
 
         TSB左右幅表示.Checked = True
         TSB全幅員表示.Checked = False
@@ -518,7 +518,7 @@ Err_Renamed:
     End Sub
 
     '全幅員表示
-    Private Sub TSB全幅員表示_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB全幅員表示_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB全幅員表示.Click
 
         TSB左右幅表示.Checked = False
         TSB全幅員表示.Checked = True
@@ -554,7 +554,7 @@ Err_Renamed:
     End Sub
 
     '控除数量表
-    Private Sub TSB控除数量表_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB控除数量表_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB控除数量表.Click
 
         TSB左右幅表示.Checked = False
         TSB全幅員表示.Checked = False
@@ -580,7 +580,7 @@ Err_Renamed:
     End Sub
 
     '実測値無し
-    Private Sub TSB実測値無し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB実測値無し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB実測値無し.Click
 
         ' Items(5).SubItems(8) is set to 1 to show measured values and 2 to hide them. Hiding
         ' leaves the color code in SubItems(9) unchanged, so the bracket button still takes the
@@ -614,7 +614,7 @@ Err_Renamed:
 
 
     '実測値 赤
-    Private Sub TSB実測値_赤_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB実測値_赤_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB実測値_赤.Click
 
         ' The color code in Items(5).SubItems(9) is 1 for red, 2 for blue and 3 for green. Each
         ' color choice also sets SubItems(8) to 1, which turns the display back on.
@@ -647,7 +647,7 @@ Err_Renamed:
     End Sub
 
     '実測値 青
-    Private Sub TSB実測値_青_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB実測値_青_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB実測値_青.Click
 
         TSB実測値無し.Checked = False
         TSB実測値_赤.Checked = False
@@ -678,7 +678,7 @@ Err_Renamed:
     End Sub
 
     '実測値 緑
-    Private Sub TSB実測値_緑_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB実測値_緑_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB実測値_緑.Click
 
         TSB実測値無し.Checked = False
         TSB実測値_赤.Checked = False
@@ -709,7 +709,7 @@ Err_Renamed:
     End Sub
 
     '設計値かっこ有り
-    Private Sub TSB設計かっこ有り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB設計かっこ有り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB設計かっこ有り.Click
 
         ' Items(3).SubItems(10) is the design-value bracket flag: 1 for with brackets, 2 for
         ' without.
@@ -734,7 +734,7 @@ Err_Renamed:
 
     End Sub
     '設計値かっこ無し
-    Private Sub TSB設計かっこ無し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB設計かっこ無し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB設計かっこ無し.Click
 
         TSB設計かっこ有り.Checked = False
         TSB設計かっこ無し.Checked = True
@@ -758,7 +758,7 @@ Err_Renamed:
     End Sub
 
     '実測値 有り
-    Private Sub TSB実測かっこ有り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB実測かっこ有り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB実測かっこ有り.Click
 
         ' Items(3).SubItems(11) is the measured-value bracket flag: 1 for with brackets, 2 for
         ' without.
@@ -794,7 +794,7 @@ Err_Renamed:
     End Sub
 
     '実測値 無し
-    Private Sub TSB実測かっこ無し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB実測かっこ無し_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB実測かっこ無し.Click
 
         ' Choosing no brackets turns the button black, whatever color is stored in
         ' Items(5).SubItems(9).

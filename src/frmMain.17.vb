@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub TSB実測値かっこ_Click(sender As Object, e As EventArgs)
+    Private Sub TSB実測値かっこ_Click(sender As Object, e As EventArgs) Handles TSB実測値かっこ.Click
         ' "1" gives red, "2" blue, anything else green.
         If fＨデータ.LVＨ基本.Items(5).SubItems(9).Text = "1" Then
             TSB実測かっこ有り.ForeColor = Color.Red
