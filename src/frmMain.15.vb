@@ -362,9 +362,6 @@ L1:
                    "HSヘロン＆平積展開図", MessageBoxButtons.OK, _
                     MessageBoxIcon.Error)
         frmHSデータ入力.ShowDialog()
-
-        ' After the input form is closed, this form closes as well.
-        Me.Close()
     End Sub
 
     Private Sub TSB最前へ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB最前へ.Click
