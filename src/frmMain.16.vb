@@ -480,6 +480,7 @@ Err_Renamed:
 
         TSB左右幅表示.Checked = True
         TSB全幅員表示.Checked = False
+        TSB控除数量表.Checked = False
         TSB左右全.Text = "左右幅"
 
         'データ書き込み
@@ -522,6 +523,7 @@ Err_Renamed:
 
         TSB左右幅表示.Checked = False
         TSB全幅員表示.Checked = True
+        TSB控除数量表.Checked = False
         TSB左右全.Text = "全幅員"
 
         'データ書き込み
