@@ -334,9 +334,10 @@ Err_Renamed:
     '展開図
     Private Sub TSB文字サイズ_TextChanged(sender As System.Object, e As System.EventArgs) Handles TSB文字サイズ.TextChanged
 
-        ' Nothing is written until an MDI child is open. These size handlers redraw only the
-        ' drawing panel, whichever view is shown.
-        If (Me.ActiveMdiChild Is Nothing) Then Exit Sub
+        ' Nothing is written until an MDI child is open, nor while the box holds no number (an
+        ' empty box or a lone "-" while typing), which the drawing could not read. These size
+        ' handlers redraw only the drawing panel, whichever view is shown.
+        If (Me.ActiveMdiChild Is Nothing) Or Not IsNumeric(TSB文字サイズ.Text) Then Exit Sub
 
         fＨデータ.LVＨ基本.Items(6).SubItems(13).Text = TSB文字サイズ.Text
 
@@ -349,7 +350,7 @@ Err_Renamed:
     '展開図
     Private Sub TSB数量表サイズ_TextChanged(sender As System.Object, e As System.EventArgs) Handles TSB数量表サイズ.TextChanged
 
-        If (Me.ActiveMdiChild Is Nothing) Then Exit Sub
+        If (Me.ActiveMdiChild Is Nothing) Or Not IsNumeric(TSB数量表サイズ.Text) Then Exit Sub
 
         ' The table size goes to Items(6).SubItems(12), and the drawing text size to SubItems(13).
         fＨデータ.LVＨ基本.Items(6).SubItems(12).Text = TSB数量表サイズ.Text
@@ -363,7 +364,7 @@ Err_Renamed:
     '表題サイズ
     Private Sub TSB表題サイズ_TextChanged(sender As System.Object, e As System.EventArgs) Handles TSB表題サイズ.TextChanged
 
-        If (Me.ActiveMdiChild Is Nothing) Then Exit Sub
+        If (Me.ActiveMdiChild Is Nothing) Or Not IsNumeric(TSB表題サイズ.Text) Then Exit Sub
 
         ' The title size goes to Items(6).SubItems(11).
         fＨデータ.LVＨ基本.Items(6).SubItems(11).Text = TSB表題サイズ.Text

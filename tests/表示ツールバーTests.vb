@@ -73,9 +73,13 @@ Public Class 表示ツールバーTests
     End Sub
 
     <Fact>
-    Public Sub シートを閉じた後のサイズ欄は何も書かない()
+    Public Sub サイズ欄は数でない間とシートを閉じた後は何も書かない()
         f = 番.新規シート()
         Dim シート = fＨデータ
+        ' 「-3」を打つ途中の「-」。図は前の値のまま描ける。
+        f.TSB文字サイズ.Text = "-"
+        Assert.Equal("0", 基本(6, 13))
+        絵(シート.Panel1)
         番.実行(Sub() f.閉じる1.PerformClick())
         Assert.Null(f.ActiveMdiChild)
         f.TSB文字サイズ.Text = "+3"
