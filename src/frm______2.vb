@@ -1127,7 +1127,6 @@ Partial Public Class frmデータシート
             表題Y = 157
         End If
 
-        Z = fMain.TSB表題サイズ.Text
         Z = fＨデータ.LVＨ基本.Items(6).SubItems(11).Text
         ' FS3 divides the scale. Values below 1 enlarge the title block and values above 1 shrink
         ' it. 表題X and 表題Y are chosen so the block's lower-right corner stays near the A1 corner
@@ -2451,7 +2450,6 @@ SealofMark1017:
         Dim 実全幅員, 平均幅員, 実平均幅員, 区間面積, 実区間面積 As String
         Dim 控除No, 控除名称, 控除数量, 控除単位, 控除面積 As String
 
-        siA = fMain.TSB数量表サイズ.Text
         siA = fＨデータ.LVＨ基本.Items(6).SubItems(12).Text
         ' FS6 is the table size divisor and works like FS3: values below 1 enlarge the tables. siA
         ' comes from Items(6).SubItems(12), and values outside −9..8 act as 0.

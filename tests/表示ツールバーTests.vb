@@ -77,13 +77,13 @@ Public Class 表示ツールバーTests
         f = 番.新規シート()
         Dim シート = fＨデータ
         ' 「-3」を打つ途中の「-」。図は前の値のまま描ける。
-        f.TSB文字サイズ.Text = "-"
-        Assert.Equal("0", 基本(6, 13))
+        f.TSB表題サイズ.Text = "-"
+        Assert.Equal("0", 基本(6, 11))
         絵(シート.Panel1)
         番.実行(Sub() f.閉じる1.PerformClick())
         Assert.Null(f.ActiveMdiChild)
-        f.TSB文字サイズ.Text = "+3"
-        Assert.Equal("0", シート.LVＨ基本.Items(6).SubItems(13).Text)
+        f.TSB表題サイズ.Text = "+3"
+        Assert.Equal("0", シート.LVＨ基本.Items(6).SubItems(11).Text)
     End Sub
 
     <Fact>
