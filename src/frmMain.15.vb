@@ -123,7 +123,7 @@ L0:
     '****************
     '*****ページ設定****
     '****************
-    Private Sub TSBﾍﾟｰｼﾞ設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSBﾍﾟｰｼﾞ設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBﾍﾟｰｼﾞ設定.Click
         'フォーム設定
         On Error GoTo L0
         Call ﾍﾟｰｼﾞ設定1_Click(ﾍﾟｰｼﾞ設定1, New System.EventArgs())
@@ -410,9 +410,6 @@ L1:
                    "HSヘロン＆平積展開図", MessageBoxButtons.OK, _
                     MessageBoxIcon.Error)
         frmHSデータ入力.ShowDialog()
-
-        ' After the input form is closed, this form closes as well.
-        Me.Close()
     End Sub
 
     Private Sub TSB最前へ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB最前へ.Click
