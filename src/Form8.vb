@@ -421,8 +421,8 @@ Partial Public Class frmデータ入力
     ''' after it would pass the frame's right edge less its left margin (A1 3200 - 50), because the
     ''' segment to a break station is still drawn at the end of the old row. A row whose lower part
     ''' (right side, station markers and names) would pass the top of the quantity table
-    ''' (TB数量表Ｙ) starts a new drawing at station 1's X and Y, up to drawing 9. Lengths are in sheet units as 面積再計算 makes them: one metre is 7.875 ×
-    ''' 500 / scale. The row pitch is the widest left side (width plus median) plus the widest
+    ''' (TB数量表Ｙ) starts a new drawing at station 1's X and Y, up to drawing 9. Lengths are in
+    ''' sheet units as 面積再計算 makes them: one metre is 7.875 × 500 / scale. The row pitch is the widest left side (width plus median) plus the widest
     ''' right side plus 120 × 300 / horizontal scale for the station markers and names below it.
     ''' </summary>
     Sub 自動段変用()
