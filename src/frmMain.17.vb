@@ -115,12 +115,17 @@ L0:
     End Sub
 
 
+    ' Mono's Application.Exit raises Closing again, so Closing does nothing while 終了1_Click runs.
+    Private 終了中 As Boolean
+
     Private Sub frmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+        If 終了中 Then Exit Sub
         終了1_Click(終了1, New EventArgs)
     End Sub
 
     Private Sub 終了1_Click(sender As Object, e As EventArgs) Handles 終了1.Click
         On Error GoTo L2
+        終了中 = True
         fMain = Me
         IsMdiContainer = True
         Dim Rkey1 As RegistryKey = Registry.CurrentUser
@@ -150,6 +155,9 @@ L0:
         Else
             Dim frm登録情報b As New frm購入手続
             frm登録情報b.ShowDialog()
+            ' Under Mono, 閉じる's Application.Exit ends only this dialog's message loop: end here.
+            If IsDisposed Then End
+            終了中 = False
             ' This skips the save prompt and Application.Exit; when called from Closing, the close
             ' still goes ahead because e.Cancel is never set.
             Exit Sub
@@ -167,6 +175,8 @@ L0:
             End Select
         End If
         Application.Exit()
+        Exit Sub
 L2:
+        終了中 = False
     End Sub
 End Class

@@ -46,13 +46,27 @@ Public Class ライセンスTests
     End Sub
 
     <Fact>
-    Public Sub サンプル版の終了は購入手続を出す()
+    Public Sub サンプル版の終了は購入手続を一度だけ出す()
         Dim 番 As New ダイアログ番
         Dim f = 起動(番)
         Try
+            ' 購入手続の閉じる (Application.Exit) は Mono ではメイン画面の Closing をもう一度起こす。
+            ' テストの実行を終わらせないよう、その終了はテスト側で取り消す。
+            AddHandler f.Closing, Sub(s, e) e.Cancel = True
+            Dim 押した As Boolean
+            番.応答 = Function(d)
+                         If Not TypeOf d Is frm購入手続 OrElse 押した Then Return False
+                         押した = True
+                         d.BeginInvoke(Sub()
+                                           CType(d, frm購入手続).閉じる.PerformClick()
+                                           d.DialogResult = DialogResult.Cancel
+                                       End Sub)
+                         Return True
+                     End Function
             Dim n = 番.開いたフォーム.Count
             番.実行(Sub() f.終了1.PerformClick())
-            Assert.IsType(Of frm購入手続)(番.開いたフォーム(n))
+            Assert.True(押した)
+            Assert.Equal(1, 番.開いたフォーム.Skip(n).OfType(Of frm購入手続)().Count())
         Finally
             f.Dispose()
         End Try
