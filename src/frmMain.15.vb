@@ -111,9 +111,12 @@ L0:
                 ' zoom.
                 .PrintPreviewControl.AutoZoom = False
                 .PrintPreviewControl.Zoom = 0.5
-                ' Mono's preview leaves its own controller on the document, so 印刷 would print
-                ' into it: the document's controller is put back after the preview.
+                ' Mono's preview keeps a print dialog's controller that it finds on the document (as
+                ' after 印刷) and sends the page through it to the printer, and else leaves its own
+                ' controller there, which 印刷 would print into: the preview gets a plain controller,
+                ' and the document's own is put back after it.
                 Dim 印刷制御 As PrintController = PrintDocument1.PrintController
+                PrintDocument1.PrintController = New StandardPrintController
                 .ShowDialog()
                 PrintDocument1.PrintController = 印刷制御
             End With

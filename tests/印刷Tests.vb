@@ -68,6 +68,43 @@ Public Class 印刷Tests
         Assert.Equal("A4 827 1169", 用紙.PaperName & " " & 用紙.Width & " " & 用紙.Height)
     End Sub
 
+    ' テスト用のプリンター: 受け取ったページを数え、白い画像に描かせる。
+    Private Class 数えるプリンター
+        Inherits PrintController
+        Public ページ数 As Integer
+        Public Overrides Function OnStartPage(document As PrintDocument, e As PrintPageEventArgs) As Graphics
+            ページ数 += 1
+            Return Graphics.FromImage(New Bitmap(850, 1200))
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub 印刷の後のプレビューはページを受け取りプリンターに送らない()
+        ' Mono の印刷ダイアログの OK は文書のプリンターを状態表示付きのものに包む。プレビューには CUPS のプリンターが要る。
+        Dim f = 番.新規シート()
+        Dim プリンター As New 数えるプリンター
+        f.PrintDocument1.PrintController = プリンター
+        Dim 描いた頁 = 0
+        AddHandler f.PrintDocument1.PrintPage, Sub() 描いた頁 += 1
+        Dim 印刷番 As New ダイアログ番
+        印刷番.応答 = Function(d)
+                       d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                       Return True
+                   End Function
+        印刷番.実行(Sub() f.印刷1.PerformClick())
+        Assert.Equal(1, プリンター.ページ数)
+        Dim プレビュー番 As New ダイアログ番
+        プレビュー番.応答 = Function(d)
+                          If Not TypeOf d Is frm印刷倍率 Then Return False
+                          CType(d, frm印刷倍率).btn決定.PerformClick()
+                          Return True
+                      End Function
+        プレビュー番.実行(Sub() f.プレビュー1.PerformClick())
+        Assert.IsType(Of PrintPreviewDialog)(プレビュー番.開いたフォーム.Last())
+        Assert.Equal(1, プリンター.ページ数)
+        Assert.Equal(2, 描いた頁)
+    End Sub
+
     <Fact>
     Public Sub シートがなければ印刷しない()
         Dim f As New frmMain
