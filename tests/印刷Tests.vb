@@ -84,8 +84,6 @@ Public Class 印刷Tests
         Dim f = 番.新規シート()
         Dim プリンター As New 数えるプリンター
         f.PrintDocument1.PrintController = プリンター
-        Dim 描いた頁 = 0
-        AddHandler f.PrintDocument1.PrintPage, Sub() 描いた頁 += 1
         Dim 印刷番 As New ダイアログ番
         印刷番.応答 = Function(d)
                        d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
@@ -93,16 +91,22 @@ Public Class 印刷Tests
                    End Function
         印刷番.実行(Sub() f.印刷1.PerformClick())
         Assert.Equal(1, プリンター.ページ数)
+        ' プレビューの画面を描かせ（そのときページが作られる）、受け取ったページの数を見る。
+        Dim プレビューの頁 = -1
         Dim プレビュー番 As New ダイアログ番
         プレビュー番.応答 = Function(d)
-                          If Not TypeOf d Is frm印刷倍率 Then Return False
-                          CType(d, frm印刷倍率).btn決定.PerformClick()
-                          Return True
+                          If TypeOf d Is frm印刷倍率 Then
+                              CType(d, frm印刷倍率).btn決定.PerformClick()
+                              Return True
+                          End If
+                          Dim 画面 = CType(d, PrintPreviewDialog).PrintPreviewControl
+                          画面.DrawToBitmap(New Bitmap(画面.Width, 画面.Height), 画面.ClientRectangle)
+                          プレビューの頁 = CType(GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(画面), Array).Length
+                          Return False
                       End Function
         プレビュー番.実行(Sub() f.プレビュー1.PerformClick())
-        Assert.IsType(Of PrintPreviewDialog)(プレビュー番.開いたフォーム.Last())
         Assert.Equal(1, プリンター.ページ数)
-        Assert.Equal(2, 描いた頁)
+        Assert.Equal(1, プレビューの頁)
     End Sub
 
     <Fact>
