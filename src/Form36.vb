@@ -644,17 +644,15 @@ Partial Public Class frmデータシート
                         End If
                     End If
 
-                    ' The page subtotal restarts at the row after the repeated one, so the
-                    ' carried-over station is not counted twice. The repeated row still goes
-                    ' through the Else branch, but the reset here replaces what that branch
-                    ' added.
-                    If k = 30 * (頁1 - 1) + 1 Then
-                        L = fＨデータ.ListView3.Items(k).SubItems(6).Text
-                        JL = fＨデータ.ListView3.Items(k).SubItems(13).Text
-                        SS = fＨデータ.ListView3.Items(k).SubItems(11).Text
-                        JSS = fＨデータ.ListView3.Items(k).SubItems(18).Text
-                        SSR = fＨデータ.ListView3.Items(k).SubItems(12).Text
-                        JSSR = fＨデータ.ListView3.Items(k).SubItems(19).Text
+                    ' The page subtotal starts at 0 on the repeated row, so the carried-over
+                    ' station, counted on the page before, is not counted twice.
+                    If k = 30 * (頁1 - 1) Then
+                        L = 0
+                        JL = 0
+                        SS = 0
+                        JSS = 0
+                        SSR = 0
+                        JSSR = 0
                     Else
                         L = CDbl(L) + CDbl(fＨデータ.ListView3.Items(k).SubItems(6).Text)
                         JL = CDbl(JL) + CDbl(fＨデータ.ListView3.Items(k).SubItems(13).Text)
@@ -1304,13 +1302,13 @@ Partial Public Class frmデータシート
                         End If
                     End If
 
-                    ' The subtotal starts after the repeated first row, so that station is
+                    ' The subtotal starts at 0 on the repeated first row, so that station is
                     ' counted only on the page before.
-                    If k = 30 * (頁2 - 1) + 1 Then
-                        L = fＨデータ.ListView3.Items(k).SubItems(6).Text
-                        JL = fＨデータ.ListView3.Items(k).SubItems(13).Text
-                        SS = fＨデータ.ListView3.Items(k).SubItems(46).Text
-                        JSS = fＨデータ.ListView3.Items(k).SubItems(47).Text
+                    If k = 30 * (頁2 - 1) Then
+                        L = 0
+                        JL = 0
+                        SS = 0
+                        JSS = 0
                     Else
                         L = CDbl(L) + CDbl(fＨデータ.ListView3.Items(k).SubItems(6).Text)
                         JL = CDbl(JL) + CDbl(fＨデータ.ListView3.Items(k).SubItems(13).Text)
@@ -1527,6 +1525,7 @@ Partial Public Class frmデータシート
                     f = 32
                 End If
 
+                SS = 0
                 For k = 0 To f - 1
                     番号 = fＨデータ.LVM控除.Items(k).SubItems(1).Text
                     控除名 = fＨデータ.LVM控除.Items(k).SubItems(2).Text
@@ -1595,6 +1594,8 @@ Partial Public Class frmデータシート
                 ' lands at -836 + 100 + 896 = 160, the same place as row 0 on page 1.
                 Y1 = -836 - 896 * (頁3 - 2)
 
+                SS = 0
+                SS累計 = 0
                 For k = 32 * (頁3 - 1) To f - 1
                     番号 = fＨデータ.LVM控除.Items(k).SubItems(1).Text
                     控除名 = fＨデータ.LVM控除.Items(k).SubItems(2).Text

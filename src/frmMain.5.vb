@@ -612,13 +612,15 @@ Err_TSB新規_Click:
 
         ' This runs the Click handler of Btn決定WL once, after the sheet is filled and file 1 is
         ' closed, then closes the temporary form. Show comes first because PerformClick raises
-        ' Click only when the button can be selected, meaning it is visible and enabled.
+        ' Click only when the button can be selected, meaning it is visible and enabled. The
+        ' toolbar then shows the drawing count that 決定 made.
         Dim Form1 = New frmデータ入力
 
         Form1.Show()
 
         Form1.Btn決定WL.PerformClick()
         Form1.Close()
+        Call ﾂｰﾙﾊﾞｰ図番表示()
 
         Exit Sub
 
