@@ -155,8 +155,9 @@ L0:
         Else
             Dim frm登録情報b As New frm購入手続
             frm登録情報b.ShowDialog()
-            ' Under Mono, 閉じる's Application.Exit ends only this dialog's message loop: end here.
-            If IsDisposed Then End
+            ' Under Mono, 閉じる's Application.Exit ends only this dialog's message loop, and the
+            ' main loop's quit goes to this window, gone by then: it is sent again, to no window.
+            If IsDisposed Then My.Application.ApplicationContext.MainForm = Nothing : Application.Exit()
             終了中 = False
             ' This skips the save prompt and Application.Exit; when called from Closing, the close
             ' still goes ahead because e.Cancel is never set.
