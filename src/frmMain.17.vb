@@ -156,7 +156,8 @@ L0:
             Dim frm登録情報b As New frm購入手続
             frm登録情報b.ShowDialog()
             ' Under Mono, 閉じる's Application.Exit ends only this dialog's message loop, and the
-            ' main loop's quit goes to this window, gone by then: it is sent again, to no window.
+            ' main loop's quit is sent to this window, already gone: with the window taken out of
+            ' the application's context, Exit sends it again where the main loop gets it.
             If IsDisposed Then My.Application.ApplicationContext.MainForm = Nothing : Application.Exit()
             終了中 = False
             ' This skips the save prompt and Application.Exit; when called from Closing, the close
