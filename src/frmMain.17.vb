@@ -115,12 +115,15 @@ L0:
     End Sub
 
 
-    ' Mono's Application.Exit raises Closing again, so Closing does nothing while 終了1_Click runs.
+    ' Mono's Application.Exit raises Closing again, so Closing does nothing while 終了1_Click runs;
+    ' when Exit has already closed and disposed this window, Closing cancels so that Mono's close
+    ' stops there.
     Private 終了中 As Boolean
 
     Private Sub frmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         If 終了中 Then Exit Sub
         終了1_Click(終了1, New EventArgs)
+        If IsDisposed Then e.Cancel = True
     End Sub
 
     Private Sub 終了1_Click(sender As Object, e As EventArgs) Handles 終了1.Click
@@ -160,8 +163,8 @@ L0:
             ' the application's context, Exit sends it again where the main loop gets it.
             If IsDisposed Then My.Application.ApplicationContext.MainForm = Nothing : Application.Exit()
             終了中 = False
-            ' This skips the save prompt and Application.Exit; when called from Closing, the close
-            ' still goes ahead because e.Cancel is never set.
+            ' This skips the save prompt and Application.Exit; when called from Closing and the
+            ' window is still open, the close still goes ahead because e.Cancel is not set.
             Exit Sub
         End If
 L0:
