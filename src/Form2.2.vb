@@ -11,6 +11,7 @@ Partial Public Class frmデータ入力
     ''' column 18, then move to the next station.
     ''' </summary>
     Private Sub TB中分R_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB中分R.KeyPress
+        If ListView3.SelectedItems.Count = 0 Then Exit Sub
         Dim i As Integer = ListView3.SelectedItems(0).Index
 
         Dim k As Integer
@@ -90,6 +91,7 @@ label1:
     ''' show the millimetre difference, then move on to the width input.
     ''' </summary>
     Private Sub TB実単距離_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB実単距離.KeyPress
+        If ListView2.SelectedItems.Count = 0 Then Exit Sub
         Dim i As Integer = ListView2.SelectedItems(0).Index
 
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
@@ -160,6 +162,7 @@ label1:
     ''' second station on, work out the left average width and area.
     ''' </summary>
     Private Sub TB実幅員L_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB実幅員L.KeyPress
+        If ListView2.SelectedItems.Count = 0 Then Exit Sub
         Dim i As Integer = ListView2.SelectedItems(0).Index
         Dim k As Integer
         k = CType(Label1.Text, Integer) - 2
@@ -279,6 +282,7 @@ label1:
     ''' </summary>
     Private Sub TB実幅員R_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB実幅員R.KeyPress
 
+        If ListView2.SelectedItems.Count = 0 Then Exit Sub
         Dim i As Integer = ListView2.SelectedItems(0).Index
 
         Dim k As Integer
@@ -440,6 +444,7 @@ label1:
     ''' areas are worked out on this path.
     ''' </summary>
     Private Sub TB実全幅員_KeyPress1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB実全幅員.KeyPress
+        If ListView2.SelectedItems.Count = 0 Then Exit Sub
         Dim i As Integer = ListView2.SelectedItems(0).Index
         Dim k As Integer
         Dim m As Integer = ListView2.Items.Count
