@@ -58,9 +58,12 @@ Partial Public Class frmデータ入力
             ListView3_Click(ListView3, New System.EventArgs())
         End If
         '略図入力データを設定（入力で必要な部分だけ）
-        If fＨデータ.LVＨ基本.Items(8).SubItems(3).Text = Nothing Then Me.TB測点間距離.Text = "20" : Me.ComboBox1M.Text = "No."
-        Me.ComboBox1M.Text = fＨデータ.LVＨ基本.Items(8).SubItems(2).Text
-        Me.TB測点間距離.Text = fＨデータ.LVＨ基本.Items(8).SubItems(3).Text
+        If fＨデータ.LVＨ基本.Items(8).SubItems(3).Text = Nothing Then
+            Me.TB測点間距離.Text = "20" : Me.ComboBox1M.Text = "No."
+        Else
+            Me.ComboBox1M.Text = fＨデータ.LVＨ基本.Items(8).SubItems(2).Text
+            Me.TB測点間距離.Text = fＨデータ.LVＨ基本.Items(8).SubItems(3).Text
+        End If
         Me.TB縮尺横.Text = fＨデータ.LVＨ基本.Items(8).SubItems(6).Text
         Me.TB縮尺縦.Text = fＨデータ.LVＨ基本.Items(8).SubItems(7).Text
         Me.TB数量表Ｘ.Text = fＨデータ.LVＨ基本.Items(8).SubItems(10).Text
@@ -176,6 +179,7 @@ Partial Public Class frmデータ入力
     ''' fields. The column order follows the rows built on load.
     ''' </summary>
     Private Sub ListView2_Click(sender As Object, e As EventArgs) Handles ListView2.Click
+        If Me.ListView2.SelectedItems.Count = 0 Then Exit Sub
         Dim n As Integer = Me.ListView2.SelectedItems(0).Index
         If Me.ListView2.SelectedItems.Count > 0 Then
             Me.Label1.Text = Me.ListView2.SelectedItems.Item(0).Text
@@ -216,7 +220,7 @@ Partial Public Class frmデータ入力
     Private Sub TB１行挿入D1_Click(sender As Object, e As EventArgs) Handles TB１行挿入D1.Click
         ' Label1M holds the 1-based number of the selected row. "0" or empty means no row has been
         ' chosen yet.
-        If Me.Label1M.Text = "0" Or Me.Label1M.Text = Nothing Then
+        If Me.Label1M.Text = "0" Or Me.Label1M.Text = Nothing Or ListView3.SelectedItems.Count = 0 Then
             MessageBox.Show("挿入する行（測点）を指定してください !", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
