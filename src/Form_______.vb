@@ -77,6 +77,7 @@ Partial Public Class frmデータシート
         Me.Panel3.Visible = False
         fData.ShowDialog()
 L0:
+        fData.Dispose()
     End Sub
 
     Private Sub Cmnu作図詳細_Click(sender As Object, e As EventArgs) Handles Cmnu作図詳細.Click
@@ -88,6 +89,7 @@ L0:
         Me.Panel3.Visible = False
         f設定 = New frm図面詳細設定
         f設定.ShowDialog()
+        f設定.Dispose()
 L0:
     End Sub
 
@@ -217,5 +219,6 @@ L0:
         Me.Panel3.Visible = False
         f線反転.ShowDialog()
 L0:
+        f線反転.Dispose()
     End Sub
 End Class
