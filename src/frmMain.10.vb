@@ -1093,9 +1093,8 @@ label1:
                 sheet1.Range("P38").Formula = "=P37"
 
                 控除点数 = fＨデータ.LVM控除.Items.Count
-                ' Page (2) is drawn only for 33 or more items. At exactly 33 it is drawn with no
-                ' rows filled.
-                If 控除点数 < 33 Then
+                ' Page (2) is drawn only for more than 33 items.
+                If 控除点数 <= 33 Then
                     GoTo label2
                 End If
                 ' Page (2) repeats page (1)'s layout 40 rows lower, in rows 42–78.
@@ -1210,8 +1209,8 @@ label1:
                 sheet1.Range("Z38").Formula = "=Z37"
 
                 控除点数 = fＨデータ.LVM控除.Items.Count
-                ' As above, page (2) is drawn only for 33 or more items.
-                If 控除点数 < 33 Then
+                ' As above, page (2) is drawn only for more than 33 items.
+                If 控除点数 <= 33 Then
                     GoTo label2
                 End If
                 sheet1.Cells(42, 23) = "　　　　　　　　（控　除）　面　積　計　算　書（２）"
