@@ -1122,11 +1122,10 @@ Partial Public Class frmMain
         ' i控 is reset to the full count, because the value above was capped at 33.
         i控 = fＨデータ.LVM控除.Items.Count
 
-        ' The second page is drawn only when there are 33 or more items. With exactly 33 items it
-        ' is drawn with no item rows.
-        If i控 < 33 Then Exit Sub
+        ' The second page is drawn only when there are more than 33 items.
+        If i控 <= 33 Then Exit Sub
 
-        SheetM3.Cells(42, 3) = "　　（控　除）　面　積　計　算　書（１）"
+        SheetM3.Cells(42, 3) = "　　（控　除）　面　積　計　算　書（２）"
         SheetM3.Range("C42:F42").Font.Size = 14
 
 
