@@ -31,8 +31,11 @@ Skip:
         Else
             Dim reghs As RegistryKey = Registry.CurrentUser
             Dim selectkey As RegistryKey = reghs.OpenSubKey("Software\OBTARIX Office\tenkaizu2")
-            Dim stringHOC As String = selectkey.GetValue("HOC")
-            selectkey.Close()
+            Dim stringHOC As String = Nothing
+            If selectkey IsNot Nothing Then
+                stringHOC = selectkey.GetValue("HOC")
+                selectkey.Close()
+            End If
 
             ' Only the exact string "1" counts as installed. Any other value, including no value,
             ' leads to the install prompt.
@@ -83,8 +86,11 @@ Skip:
         Else
             Dim reghs As RegistryKey = Registry.CurrentUser
             Dim selectkey As RegistryKey = reghs.OpenSubKey("Software\OBTARIX Office\tenkaizu2")
-            Dim stringHOCpao As String = selectkey.GetValue("HOCpao")
-            selectkey.Close()
+            Dim stringHOCpao As String = Nothing
+            If selectkey IsNot Nothing Then
+                stringHOCpao = selectkey.GetValue("HOCpao")
+                selectkey.Close()
+            End If
 
             ' The HOCpao flag must be "1". Any other value falls through to the "not installed"
             ' message at the end of this branch.
@@ -144,6 +150,7 @@ Skip:
         Dim reghs As RegistryKey = Registry.CurrentUser
         Dim selectkey As RegistryKey = reghs.OpenSubKey("Software\OBTARIX Office\tenkaizu2")
         appPass = selectkey.GetValue("appPass")
+        selectkey.Close()
 
         ' The template file is started rather than the program itself, so whichever program
         ' Windows associates with the .hoc extension opens it.
