@@ -23,7 +23,7 @@ ErrorHandler:
         fＨデータ.LVＨ基本.Items(2 - 1).SubItems(15 - 1).Text = "100"
         fＨデータ.LVＨ基本.Items(2 - 1).SubItems(16 - 1).Text = "2"
 
-        ' From here an error ends the sub with no save and no message; an error on the lines above
+        ' From here an error ends the sub with an error message and no save; an error on the lines above
         ' reaches the caller.
         On Error GoTo ErrorHandler
         If Me.ActiveMdiChild.Name = "frmデータシート" Then
@@ -31,11 +31,11 @@ ErrorHandler:
                 .Filter = "面積展開図ファイル (*.DXF)|*.DXF"
                 .RestoreDirectory = True
                 .InitialDirectory = "C:\HS展開データ"
-                Call .ShowDialog()
+                If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             End With
-            ' Strips an upper-case .DXF so it is not doubled: C:\a\b.DXF and C:\a\b both give
+            ' Strips a .DXF in any case so it is not doubled: C:\a\b.DXF and C:\a\b both give
             ' C:\a\b.DXF.
-            If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".DXF" Then
+            If UCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".DXF" Then
                 ファイル名 = Microsoft.VisualBasic.Left(SaveFileDialog1.FileName, Len(SaveFileDialog1.FileName) - 4)
             Else
                 ファイル名 = SaveFileDialog1.FileName
@@ -46,7 +46,9 @@ ErrorHandler:
         Call ＤＸＦ保存()
 
         MessageBox.Show("【" & ファイル名 & "】を(JW CAD)ＤＸＦファイル形式で保存しました。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Exit Sub
 ErrorHandler:
+        MessageBox.Show(Err.Description, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     Private Sub ＤＸＦAuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ＤＸＦAuto.Click
@@ -71,9 +73,9 @@ ErrorHandler:
                 .Filter = "面積展開図ファイル (*.DXF)|*.DXF"
                 .RestoreDirectory = True
                 .InitialDirectory = "C:\HS展開データ"
-                Call .ShowDialog()
+                If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             End With
-            If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".DXF" Then
+            If UCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".DXF" Then
                 ファイル名 = Microsoft.VisualBasic.Left(SaveFileDialog1.FileName, Len(SaveFileDialog1.FileName) - 4)
             Else
                 ファイル名 = SaveFileDialog1.FileName
@@ -84,7 +86,9 @@ ErrorHandler:
         Call ＤＸＦ保存()
 
         MessageBox.Show("【" & ファイル名 & "】を(AutoCAD)ＤＸＦファイル形式で保存しました。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Exit Sub
 ErrorHandler:
+        MessageBox.Show(Err.Description, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     ''' <summary>
