@@ -50,14 +50,14 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This mirrors the shrink step: it adds 0.1 per click while the cell is below "2.0" as text,
+    ''' This mirrors the shrink step: it adds 0.1 per click while the cell is below 2.0 as a number,
     ''' and it redraws either way.
     ''' </summary>
     Private Sub TSB拡大_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB拡大.Click
         Dim 左 As Single
         Dim 上 As Single
 
-        If fＨデータ.LVＨ基本.Items(4).SubItems(1).Text < "2.0" Then       '2.0更に大きく設定しようとした場合は何もしない
+        If CDbl(fＨデータ.LVＨ基本.Items(4).SubItems(1).Text) < 2.0 Then       '2.0更に大きく設定しようとした場合は何もしない
 
             '倍率 
             左 = fＨデータ.LVＨ基本.Items(4).SubItems(1).Text
