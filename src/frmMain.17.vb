@@ -105,6 +105,7 @@ L0:
         ' A missing key raises here, as there is no On Error.
         rkey = rkey.OpenSubKey("Software\OBTARIX Office\tenkaizu2") '読み出し専用
         appPass = CStr(rkey.GetValue("appPass"))
+        rkey.Close()
         Help.ShowHelp(Me, appPass + "\tenkaizu.chm")
     End Sub
     Private Sub 操作説明1_Click(sender As Object, e As EventArgs) Handles 操作説明1.Click
