@@ -182,6 +182,7 @@ Err_TSB新規_Click:
             frm図面サイズForm.Show()
         Else
             MessageBox.Show("現在開いているファイルを閉じてから新規ファイルを開いて下さい", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            frmData.Dispose()
         End If
         Exit Sub
 
@@ -267,7 +268,7 @@ Err_TSB新規_Click:
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The name is checked again after the dialog, so a typed name with another ending
                 ' is refused. In that case frmData is never shown and nothing is read.
-                If Strings.Right(OpenFileDialog1.FileName, 4) = ".hsa" Then
+                If LCase(Strings.Right(OpenFileDialog1.FileName, 4)) = ".hsa" Then
                     frmData.Show()          '※ これは絶対必要・・フォームに表示させる前にListViewへのデータの表示はできない ERROR!!
 
                     ' File number 1 is fixed. FileOpen raises an error if that number is already
@@ -430,7 +431,7 @@ Err_TSB新規_Click:
                         .LVＨ基本.Items(8).SubItems(13).Text = "15"
                         ' This is derived from the file's 最大幅右; for example, 6.5 × 155.357 =
                         ' 1009.8205. An empty or non-numeric value makes CDbl throw, and the
-                        ' conversion ends silently through エラー処理.
+                        ' conversion ends with a message through エラー処理.
                         .LVＨ基本.Items(8).SubItems(14).Text = CStr(CDbl(最大幅右) * 155.357)
                         .LVＨ基本.Items(6).SubItems(1).Text = "0"
                         .LVＨ基本.Items(6).SubItems(2).Text = "2"
@@ -607,6 +608,9 @@ Err_TSB新規_Click:
                     MessageBox.Show("面積展開図ファイルを指定してください !", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
+            Else
+                frmData.Dispose()
+                Exit Sub
             End If
         End With
 
@@ -625,7 +629,9 @@ Err_TSB新規_Click:
         Exit Sub
 
 エラー処理:
-
+        FileClose(1)
+        frmData.Dispose()
+        MessageBox.Show("ファイルの変換中にエラーが発生しました。" & ControlChars.CrLf & Err.Description, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
     End Sub
     ''' <summary>
