@@ -19,9 +19,9 @@ Partial Public Class frmMain
         childForm.MdiParent = Me
         Dim 入力区分 As String
 
-        ' Any runtime error from here on jumps to L0 and ends the handler without a message. This
-        ' includes a short or malformed file, a non-numeric count, or a missing grid row. The
-        ' sheet may then already be shown and only partly filled.
+        ' Any runtime error from here on jumps to L0, which closes the file and the new sheet and
+        ' then shows a message. This includes a short or malformed file, a non-numeric count, or a
+        ' missing grid row. The sheet, which may already be shown and only partly filled, is closed.
         On Error GoTo L0
 
         If Me.ActiveMdiChild Is Nothing Then
@@ -57,10 +57,10 @@ Partial Public Class frmMain
             .Title = "面積展開図ファイルを開く"
 
             ' On OK the layout is chosen from the last three characters of the chosen file name.
-            ' The comparisons are case-sensitive, so only a lower-case "hsj" or "hsb" selects
-            ' either layout.
+            ' The characters are lowered first, so "hsj" or "hsb" in any case selects either
+            ' layout.
             If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                入力区分 = Microsoft.VisualBasic.Right(OpenFileDialog1.FileName, 3)
+                入力区分 = LCase(Microsoft.VisualBasic.Right(OpenFileDialog1.FileName, 3))
 
                 ' The sheet is shown before loading, so the rows appear in a visible window.
                 childForm.Show()
@@ -589,7 +589,7 @@ Partial Public Class frmMain
 
                 ' The label keeps the full path of the loaded file.
                 childForm.Label60.Text = OpenFileDialog1.FileName
-                ' The file is closed only on this path. The error path to L0 does not pass here.
+                ' The file is closed here on success. The error path closes it at L0.
                 FileClose(1)
 
                 ﾂｰﾙﾊﾞｰ図番表示()
@@ -622,9 +622,13 @@ Partial Public Class frmMain
                 Exit Sub
             End If
         End With
+        Exit Sub
 
-' Both the normal end and every error end here.
+' Every error ends here.
 L0:
+        FileClose(1)
+        childForm.Close()
+        MessageBox.Show("面積展開図ファイルを読み込めませんでした。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
 #End Region
