@@ -299,8 +299,8 @@ Partial Public Class frmMain
         ' With no child window this returns silently, unlike overwrite save, which shows an error.
         If ActiveMdiChild Is Nothing Then Exit Sub
 
-        ' Any error raised in the dialog or in 保存 shows the "no data sheet selected" message,
-        ' whatever its actual cause.
+        ' Any error raised in the dialog or in 保存 shows its own description. Another active
+        ' child shows the "no data sheet selected" message.
         On Error GoTo ErrHandler
         Dim OrgFname1 As String
 
@@ -339,19 +339,23 @@ Partial Public Class frmMain
 
             ファイル名 = OrgFname1 + ".hsj"
 
+            Call 保存()
+            Exit Sub
+
         End If
 
-        Call 保存()
-        Exit Sub
-
 ErrHandler:
-        MessageBox.Show("保存するデータシートは選択されていません", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("保存するデータシートは選択されていません", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
     End Sub
 #End Region
 #Region "TSB保存_Click"
     ''' <summary>
-    ''' The toolbar button reuses the overwrite save. Any error it lets through is swallowed with no
+    ''' The toolbar button reuses the overwrite save. Any error it lets through is shown in a
     ''' message.
     ''' </summary>
     Private Sub TSB保存_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSB保存.Click
@@ -359,6 +363,7 @@ ErrHandler:
         上書保存1_Click(上書保存1, New System.EventArgs())
         Exit Sub
 ErrHandler:
+        MessageBox.Show(Err.Description, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
 #End Region
@@ -391,7 +396,7 @@ ErrHandler:
 
             Call 保存()
             ' This method has no On Error, so an exception from 保存 skips this message and reaches
-            ' the caller. From the toolbar, the handler in TSB保存_Click ends it silently.
+            ' the caller. From the toolbar, the handler in TSB保存_Click shows its description.
             MessageBox.Show(ファイル名 + "を上書保存しました", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Exit Sub
