@@ -168,6 +168,7 @@ Partial Public Class frmMain
             ' to the message, the same as having no child at all.
             If ActiveMdiChild.Name = "frmデータシート" Then
                 fDF.ShowDialog()
+                fDF.Dispose()
                 Exit Sub
             End If
         End If
@@ -195,6 +196,7 @@ IchigoIsNothing:
             fＨデータ.Panel1.Visible = True
             fＨデータ.Panel3.Visible = False
             fF.ShowDialog()
+            fF.Dispose()
 
             Exit Sub
         End If
@@ -220,6 +222,7 @@ IchigoIsNothing:
             fＨデータ.Panel1.Visible = True
             fＨデータ.Panel3.Visible = False
             fF.ShowDialog()
+            fF.Dispose()
             Exit Sub
         End If
         MessageBox.Show("データシートは選択されていません", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Error)
