@@ -68,10 +68,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TSBエクセル_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBエクセル.Click
-        ' Any error raised during the export jumps to L0, so the handler ends without a message.
+        ' Any error raised during the export jumps to L0, where the error is shown to the user.
         On Error GoTo L0
         Call Excel数量表1_Click(Excel数量表1, e)
+        Exit Sub
 L0:
+        MessageBox.Show("Ｅｘｃｅｌ出力中にエラーが発生しました" & vbCrLf & Err.Description, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Stop)
     End Sub
 
 
@@ -85,8 +87,10 @@ L0:
         Dim Ｒキー As RegistryKey
         Ｒキー = Registry.CurrentUser
         Ｒキー = Ｒキー.OpenSubKey("Software\OBTARIX Office\tenkaizu2")
-        確認 = Ｒキー.GetValue("EXL")
-        Ｒキー.Close()
+        If Ｒキー IsNot Nothing Then
+            確認 = Ｒキー.GetValue("EXL")
+            Ｒキー.Close()
+        End If
 
         ' Only the exact registry value "1" starts the export. Any other value shows the
         ' not-installed message.
