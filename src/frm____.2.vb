@@ -51,22 +51,22 @@ Public Class frm印刷倍率
     End Sub
 
     ''' <summary>
-    ''' The handler does not test Checked, so it also runs when the button is unchecked.
+    ''' The handler tests Checked, so it sets the box only when the button becomes checked.
     ''' </summary>
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
-        InsatuBairitu.Text = "100"  '等倍印刷の設定
+        If RadioButton1.Checked Then InsatuBairitu.Text = "100" '等倍印刷の設定
     End Sub
 
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
-        InsatuBairitu.Text = "50"
+        If RadioButton2.Checked Then InsatuBairitu.Text = "50"
     End Sub
 
     Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
-        InsatuBairitu.Text = "35"
+        If RadioButton3.Checked Then InsatuBairitu.Text = "35"
     End Sub
 
     Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
-        InsatuBairitu.Text = "70"
+        If RadioButton4.Checked Then InsatuBairitu.Text = "70"
     End Sub
 
     Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
