@@ -166,8 +166,8 @@ nextL1:
             nM -= 1
 
             LblMカウント.Text = nM
-            PictureBox1.Visible = True
-            GroupBoxM1.Visible = False
+            PictureBox1.Visible = (nM > 0)
+            GroupBoxM1.Visible = (nM = 0)
         End If
 
         If LblMカウント.Text = "1" Then
