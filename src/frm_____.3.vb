@@ -62,10 +62,14 @@ Partial Public Class frmデータ入力
         Else
             '第1回目
             For ln測点数 = 0 To ln全行数 - 1
-                ' A row with no X coordinate is allowed and is placed later by its distance. A
-                ' row with X but no Y stops the whole recalculation. Rows before it have
-                ' already been rewritten by this loop when the message appears.
-                If ListView3.Items(ln測点数).SubItems(2).Text = "" Then
+                ' A row after the first with no X coordinate is allowed and is placed later by
+                ' its distance. A first row with no X, or a row with X but no Y, stops the
+                ' whole recalculation. Rows before it have already been rewritten by this loop
+                ' when the message appears.
+                If ln測点数 = 0 And ListView3.Items(ln測点数).SubItems(2).Text = "" Then
+                    MessageBox.Show("測点行【 " & ln測点数 + 1 & " 】の座標値が未入力です。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
+                ElseIf ListView3.Items(ln測点数).SubItems(2).Text = "" Then
                 ElseIf ListView3.Items(ln測点数).SubItems(2).Text > "0" And ListView3.Items(ln測点数).SubItems(3).Text = "" Then
                     MessageBox.Show("測点行【 " & ln測点数 + 1 & " 】の座標値が未入力です。", "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
