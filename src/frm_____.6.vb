@@ -83,6 +83,9 @@ ERR_Renamed:
             System.Windows.Forms.MessageBox.Show("送信しました")
         Catch ex As System.Net.Mail.SmtpException
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            msg.Dispose()
+            sc.Dispose()
         End Try
     End Sub
 
@@ -251,6 +254,9 @@ ERR_Renamed:
             System.Windows.Forms.MessageBox.Show("送信しました")
         Catch ex As System.Net.Mail.SmtpException
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            msg.Dispose()
+            sc.Dispose()
         End Try
     End Sub
 
@@ -344,6 +350,9 @@ ERR_Renamed:
             System.Windows.Forms.MessageBox.Show("送信しました")
         Catch ex As System.Net.Mail.SmtpException
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            msg.Dispose()
+            sc.Dispose()
         End Try
     End Sub
 
@@ -437,6 +446,9 @@ ERR_Renamed:
             System.Windows.Forms.MessageBox.Show("送信しました")
         Catch ex As System.Net.Mail.SmtpException
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            msg.Dispose()
+            sc.Dispose()
         End Try
     End Sub
 
@@ -527,6 +539,9 @@ ERR_Renamed:
             System.Windows.Forms.MessageBox.Show("送信しました")
         Catch ex As System.Net.Mail.SmtpException
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            msg.Dispose()
+            sc.Dispose()
         End Try
     End Sub
 
@@ -608,6 +623,9 @@ ERR_Renamed:
             System.Windows.Forms.MessageBox.Show("送信しました")
         Catch ex As System.Net.Mail.SmtpException
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            msg.Dispose()
+            sc.Dispose()
         End Try
     End Sub
 
