@@ -351,6 +351,7 @@ Partial Public Class frmデータシート
         End If
 
         '方眼座標
+        Y1 = 0
         If fＨデータ.LVＨ基本.Items(1).SubItems(11).Text = "A1" Then
             ' Coordinate labels read 8 × i at the grid position i × 7.875. For example, i = 25
             ' sits at X 196.875 and is labelled "X=200". Each X label is rotated 90°. The
@@ -1091,7 +1092,7 @@ Partial Public Class frmデータシート
                 X1 = 20
                 X2 = 1090
                 Y1 = 20
-                Y2 = 770
+                Y2 = 790
             End If
             ' DrawRectangle takes a width and a height, so X2 and Y2 here are sizes, not corners.
             ' On A1 the frame runs from 50 to 50 + 3150 = 3200 across and from 50 to 50 + 2180 =
@@ -2778,7 +2779,7 @@ SealofMark1017:
                         ElseIf i = 0 Then
                             If fＨデータ.LVＨ基本.Items(5).SubItems(9).Text = "1" Then
                                 e.Graphics.DrawString("(" & 実測左幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 214, Y1 + 67 + Hensenkankaku * i, pag1)
-                                e.Graphics.DrawString("(" & 実測右幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 395, Y1 + 67 + Hensenkankaku * i, pag1)
+                                e.Graphics.DrawString("(" & 実測右幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 399, Y1 + 67 + Hensenkankaku * i, pag1)
                             ElseIf fＨデータ.LVＨ基本.Items(5).SubItems(9).Text = "2" Then
                                 e.Graphics.DrawString("(" & 実測左幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Blue, X1 + 214, Y1 + 67 + Hensenkankaku * i, pag1)
                                 e.Graphics.DrawString("(" & 実測右幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Blue, X1 + 399, Y1 + 67 + Hensenkankaku * i, pag1)
@@ -2791,7 +2792,7 @@ SealofMark1017:
                             e.Graphics.DrawString("(" & 実測左幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 214, Y1 + 67 + Hensenkankaku * i, pag1)
                             e.Graphics.DrawString("(" & 実左平均 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 269, Y1 + 67 + Hensenkankaku * i, pag1)
                             e.Graphics.DrawString("(" & 実左面積 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 344, Y1 + 67 + Hensenkankaku * i, pag1)
-                            e.Graphics.DrawString("(" & 実測右幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 395, Y1 + 67 + Hensenkankaku * i, pag1)
+                            e.Graphics.DrawString("(" & 実測右幅員 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 399, Y1 + 67 + Hensenkankaku * i, pag1)
                             e.Graphics.DrawString("(" & 実右平均 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 454, Y1 + 67 + Hensenkankaku * i, pag1)
                             e.Graphics.DrawString("(" & 実右面積 & ")", ﾌｫﾝﾄ10G, Brushes.Red, X1 + 529, Y1 + 67 + Hensenkankaku * i, pag1)
                         ElseIf fＨデータ.LVＨ基本.Items(5).SubItems(9).Text = "2" Then
@@ -3525,5 +3526,6 @@ SealofMark1016:
             e.Graphics.ResetTransform()
         End If
 
+        pag1.Dispose()
     End Sub
 End Class
