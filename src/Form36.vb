@@ -1671,6 +1671,7 @@ Partial Public Class frmデータシート
             e.Graphics.ResetTransform()
         End If
 
+        fStr2.Dispose()
     End Sub
 
 End Class
