@@ -196,6 +196,22 @@ Public Class データ入力Tests
         Assert.False(番.含む("最終のページです"))
     End Sub
 
+    ' 行を選ばないまま実測値や中分の欄に打っても、何も書かずエラーにもならない。
+    <Fact>
+    Public Sub 行を選ばずに実測値や中分の欄に打っても何もしない()
+        Dim 前 As String() = Nothing, 後 As String() = Nothing
+        入力画面で(Sub(d)
+                  d.TabControl1.SelectedIndex = 1            ' 実測値の入力
+                  d.ListView3.SelectedItems.Clear()
+                  前 = 列(d.ListView2, 6)
+                  For Each t In {d.TB実単距離, d.TB実幅員L, d.TB実幅員R, d.TB実全幅員, d.TB中分R}
+                      GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New KeyPressEventArgs("1"c)})
+                  Next
+                  後 = 列(d.ListView2, 6)
+              End Sub)
+        Assert.Equal(前, 後)
+    End Sub
+
     ' 全幅員だけの実測では、差は実測画面で選んだ測点の設計全幅員から取る。
     <Fact>
     Public Sub 実測全幅員の差は選んだ測点の設計全幅員から出す()

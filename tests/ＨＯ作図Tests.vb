@@ -79,6 +79,17 @@ Public Class ＨＯ作図Tests
         Assert.All(Enumerable.Range(0, cj.Count), Sub(i) Assert.InRange(cj(i) - ca(i) * 1000, -0.51, 0.51))
     End Sub
 
+    ' 保存ダイアログを取り消せば、前の名前で DXF を書くことも保存したと知らせることもない。
+    <Fact>
+    Public Sub DXFの保存ダイアログを取り消すと何も書かない()
+        シートを開く()
+        Dim 場所 = IO.Path.Combine(IO.Path.GetTempPath(), "DXF" & Guid.NewGuid().ToString("N"))
+        f.SaveFileDialog1.FileName = 場所
+        番.実行(Sub() f.HODXF1.PerformClick())
+        Assert.False(番.含む("ＤＸＦファイル形式で保存しました"))
+        Assert.False(IO.File.Exists(場所 & ".DXF"))
+    End Sub
+
     <Fact>
     Public Sub シートがなければ各コマンドが自分のメッセージを出す()
         f = New frmMain
