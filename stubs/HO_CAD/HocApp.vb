@@ -1,5 +1,5 @@
 ' Stand-in for HO_CAD, the CAD program that ＨＳ面積・展開図２ draws into through COM; it is not HO_CAD.
-' It declares only the members the program calls (frmMain.13.vb), with the types of those calls,
+' It declares only the members the program calls (frmMain.ＨＯ作図.vb), with the types of those calls,
 ' under the COM class id of HO_CAD's application object, as an interop assembly would. Instead of
 ' drawing, it writes every call it receives as one line (member name and arguments, tab-separated)
 ' at the end of the text file HO_CAD.txt in the temp folder, where a person can read what was sent.
