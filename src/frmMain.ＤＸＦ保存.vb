@@ -7,7 +7,7 @@ Partial Public Class frmMain
 
     Private Sub ＤＸＦJWW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ＤＸＦJWW.Click
         On Error GoTo ErrorHandler
-        ' Errors from the shared handler end here silently.
+        ' Errors the shared handler lets through, raised before its own handler, end here silently.
         Call HODXF1_Click(HODXF1, New System.EventArgs())
 ErrorHandler:
     End Sub
