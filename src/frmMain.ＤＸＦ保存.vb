@@ -23,8 +23,8 @@ ErrorHandler:
         fＨデータ.LVＨ基本.Items(2 - 1).SubItems(15 - 1).Text = "100"
         fＨデータ.LVＨ基本.Items(2 - 1).SubItems(16 - 1).Text = "2"
 
-        ' From here an error ends the sub with an error message and no save; an error on the lines above
-        ' reaches the caller.
+        ' From here an error ends the sub with an error message and no save; an error on the lines
+        ' above reaches the caller.
         On Error GoTo ErrorHandler
         If Me.ActiveMdiChild.Name = "frmデータシート" Then
             With SaveFileDialog1
