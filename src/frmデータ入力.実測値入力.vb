@@ -535,6 +535,7 @@ label1:
     ''' stations it is cleared.
     ''' </summary>
     Private Sub TB座標X_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TB座標X.KeyPress
+        If ListView3.SelectedItems.Count = 0 Then Exit Sub
 
         ' n holds the station number from Label1M and is refreshed on every key press, not only on
         ' Enter.

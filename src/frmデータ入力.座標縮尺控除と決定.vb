@@ -6,6 +6,7 @@ Partial Public Class frmデータ入力
     Friend WithEvents TextBoxK6 As System.Windows.Forms.TextBox
 
     Private Sub TB座標Y_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TB座標Y.KeyPress
+        If ListView3.SelectedItems.Count = 0 Then Exit Sub
         ' Label1M must hold an integer, because this handler has no error trap. A value of 1 is
         ' the only case where a bad entry gets the 100 default.
         n = Label1M.Text

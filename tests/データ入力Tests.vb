@@ -196,18 +196,20 @@ Public Class データ入力Tests
         Assert.False(番.含む("最終のページです"))
     End Sub
 
-    ' 行を選ばないまま実測値や中分の欄に打っても、何も書かずエラーにもならない。
+    ' 行を選ばないまま実測値や中分や座標の欄に打っても、何も書かずエラーにもならない。
     <Fact>
-    Public Sub 行を選ばずに実測値や中分の欄に打っても何もしない()
+    Public Sub 行を選ばずに実測値や中分や座標の欄に打っても何もしない()
         Dim 前 As String() = Nothing, 後 As String() = Nothing
         入力画面で(Sub(d)
                   d.TabControl1.SelectedIndex = 1            ' 実測値の入力
                   d.ListView3.SelectedItems.Clear()
-                  前 = 列(d.ListView2, 6)
+                  前 = 列(d.ListView2, 6).Concat(列(d.ListView3, 2)).Concat(列(d.ListView3, 3)).ToArray()
                   For Each t In {d.TB実単距離, d.TB実幅員L, d.TB実幅員R, d.TB実全幅員, d.TB中分R}
                       GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New KeyPressEventArgs("1"c)})
                   Next
-                  後 = 列(d.ListView2, 6)
+                  入れる(d.TB座標X, "5")
+                  入れる(d.TB座標Y, "5")
+                  後 = 列(d.ListView2, 6).Concat(列(d.ListView3, 2)).Concat(列(d.ListView3, 3)).ToArray()
               End Sub)
         Assert.Equal(前, 後)
     End Sub
