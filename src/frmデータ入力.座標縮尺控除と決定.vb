@@ -235,6 +235,7 @@ Partial Public Class frmデータ入力
     Private Sub TextBoxK4_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxK4.KeyPress
         ' OM and n are set on every keypress, not only on Enter. OM stays 0 when no deduction row
         ' is selected.
+        On Error GoTo 警告
         Dim OM As Integer
         If LVM控除.SelectedItems.Count > 0 Then
             OM = LVM控除.SelectedItems(0).Index

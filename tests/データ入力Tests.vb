@@ -79,6 +79,18 @@ Public Class データ入力Tests
         Assert.Equal({"1", "3.000"}, {fＨデータ.LVＨ基本.Items(6).SubItems(3).Text, fＨデータ.LVＨ基本.Items(6).SubItems(10).Text})
     End Sub
 
+    ' 控除の幅を消したまま長さで Enter を押すと、入力ミスを知らせるだけで落ちない。
+    <Fact>
+    Public Sub 控除の幅が空なら長さの入力は入力ミスを知らせる()
+        入力画面で(Sub(d)
+                  d.TabControl1.SelectedIndex = 2            ' 控除面積の入力
+                  d.BtnK新規.PerformClick()
+                  d.TextBoxK3.Text = ""
+                  入れる(d.TextBoxK4, "1.5")
+              End Sub)
+        Assert.True(番.含む("ＨＳ面積・展開図２|入力にミス（数字以外）があります"))
+    End Sub
+
     <Fact>
     Public Sub 数字でない測点は入力ミスのメッセージで断る()
         Dim 測点 As String = Nothing
