@@ -28,13 +28,17 @@ Partial Public Class frmMain
         Else
             ' The question asks whether it is fine not to save, so Yes closes the open sheet
             ' without saving, and No runs the save-as handler first and then closes the sheet.
+            ' 保存 names the sheet in Label60 only once the whole file is written, so a cancelled
+            ' or failed save keeps the sheet open and abandons the open, as Cancel does.
             Select Case MessageBox.Show("現在オープンしているのファイルを保存しなくていいですね？", "ＨＳ面積・展開図２", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case Windows.Forms.DialogResult.Yes
                     '(Ｙ)ボタンクリック時の処理
                     Me.ActiveMdiChild.Close()
                 Case Windows.Forms.DialogResult.No
                     '(Ｎ)ボタンクリック時の処理
+                    ファイル名 = Nothing
                     名前保存1_Click(名前保存1, New System.EventArgs())
+                    If fＨデータ.Label60.Text <> ファイル名 Then Exit Sub
                     Me.ActiveMdiChild.Close()
                 Case Windows.Forms.DialogResult.Cancel
                     ' Cancel keeps the current sheet and abandons the open. The new sheet is never

@@ -230,14 +230,17 @@ Err_TSB新規_Click:
         If ActiveMdiChild Is Nothing Then
         Else
             ' Yes discards the open sheet and closes it. No saves through 名前保存1_Click and closes
-            ' only afterwards, so the sheet is still ActiveMdiChild while it is being saved.
+            ' only afterwards, so the sheet is still ActiveMdiChild while it is being saved; a
+            ' cancelled or failed save, which leaves Label60 short of the new name, keeps it open.
             ' Cancel leaves before any file dialog is shown.
             A = MessageBox.Show("現在オープンしているのファイルを保存しなくていいですね？", "ＨＳ面積・展開図２", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If A = DialogResult.Yes Then
                 ActiveMdiChild.Close()
                 MessageBox.Show("ＨＳ切削＆オーバーレイの【面積・展開図】ファイルを開きます。" & ControlChars.CrLf & ControlChars.CrLf, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf A = DialogResult.No Then
+                ファイル名 = Nothing
                 Call 名前保存1_Click(名前保存1, New System.EventArgs())
+                If fＨデータ.Label60.Text <> ファイル名 Then GoTo キャンセル処理
                 MessageBox.Show("ＨＳ切削＆オーバーレイの【面積・展開図】ファイルを開きます。" & ControlChars.CrLf & ControlChars.CrLf, "ＨＳ面積・展開図２", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ActiveMdiChild.Close()
             ElseIf A = DialogResult.Cancel Then
