@@ -231,7 +231,7 @@ Err_TSB新規_Click:
         Else
             ' Yes discards the open sheet and closes it. No saves through 名前保存1_Click and closes
             ' only afterwards, so the sheet is still ActiveMdiChild while it is being saved; a
-            ' cancelled or failed save, which leaves Label60 short of the new name, keeps it open.
+            ' cancelled or failed save, which leaves Label60 without the new name, keeps it open.
             ' Cancel leaves before any file dialog is shown.
             A = MessageBox.Show("現在オープンしているのファイルを保存しなくていいですね？", "ＨＳ面積・展開図２", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If A = DialogResult.Yes Then
